@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents TextBox15 As TextBox
+    Friend WithEvents Button33 As Button
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents PictureBox39 As PictureBox
+    Friend WithEvents PictureBox38 As PictureBox
+    Friend WithEvents PictureBox37 As PictureBox
+    Friend WithEvents PictureBox36 As PictureBox
+    Friend WithEvents Label54 As Label
+    Friend WithEvents PictureBox40 As PictureBox
+    Friend WithEvents PictureBox41 As PictureBox
+    Friend WithEvents PictureBox42 As PictureBox
+    Friend WithEvents PictureBox43 As PictureBox
+    Friend WithEvents Button34 As Button
+    Friend WithEvents Button35 As Button
+    Friend WithEvents PictureBox44 As PictureBox
+    Friend WithEvents CheckBox8 As CheckBox
+    Friend WithEvents PictureBox45 As PictureBox
+    Friend WithEvents Label55 As Label
+    Friend WithEvents PictureBox47 As PictureBox
+    Friend WithEvents PictureBox48 As PictureBox
+    Friend WithEvents PictureBox49 As PictureBox
+    Friend WithEvents PictureBox50 As PictureBox
+    Friend WithEvents PictureBox51 As PictureBox
+    Friend WithEvents Label56 As Label
+    Friend WithEvents TextBox16 As TextBox
+    Friend WithEvents PictureBox46 As PictureBox
+    Friend WithEvents PictureBox52 As PictureBox
+    Friend WithEvents PictureBox53 As PictureBox
+    Friend WithEvents PictureBox54 As PictureBox
+    Friend WithEvents PictureBox55 As PictureBox
+    Friend WithEvents PictureBox56 As PictureBox
+    Friend WithEvents Label57 As Label
+    Friend WithEvents TextBox17 As TextBox
+    Friend WithEvents CheckBox9 As CheckBox
+    Friend WithEvents TextBox18 As TextBox
+    Friend WithEvents Button41 As Button
+    Friend WithEvents Button40 As Button
+    Friend WithEvents Button39 As Button
+    Friend WithEvents Button38 As Button
+    Friend WithEvents Button37 As Button
+    Friend WithEvents Button36 As Button
+    Friend WithEvents Label59 As Label
+    Friend WithEvents Label60 As Label
+    Friend WithEvents CheckBox10 As CheckBox
+    Friend WithEvents TextBox19 As TextBox
+    Friend WithEvents Label61 As Label
+    Friend WithEvents PictureBox57 As PictureBox
+    Friend WithEvents CheckBox11 As CheckBox
+    Friend WithEvents Button42 As Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox58 As PictureBox
+    Friend WithEvents TextBox21 As TextBox
+    Friend WithEvents TextBox20 As TextBox
+    Friend WithEvents CheckBox12 As CheckBox
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Label62 As Label
+    Friend WithEvents Button43 As Button
+    Friend WithEvents Button44 As Button
+    Friend WithEvents Button45 As Button
+    Friend WithEvents Button46 As Button
+    Friend WithEvents Button47 As Button
+    Friend WithEvents RichTextBox3 As RichTextBox
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents CheckBox13 As CheckBox
+    Friend WithEvents Button48 As Button
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents コピーCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 貼り付けVToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 全選択AToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 左寄せToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 中央寄せToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 右寄せToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 描画ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 戻るZToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 進むYToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 全削除ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents Panel11 As Panel
+    Friend WithEvents Label63 As Label
+    Friend WithEvents HScrollBar3 As HScrollBar
+    Friend WithEvents ComboBox28 As ComboBox
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents ComboBox29 As ComboBox
+    Friend WithEvents TextBox23 As TextBox
+    Friend WithEvents HScrollBar4 As HScrollBar
+    Friend WithEvents ComboBox31 As ComboBox
+    Friend WithEvents ComboBox30 As ComboBox
+    Friend WithEvents TextBox22 As TextBox
+    Friend WithEvents ComboBox33 As ComboBox
+    Friend WithEvents ComboBox32 As ComboBox
+    Friend WithEvents CheckBox14 As CheckBox
+    Friend WithEvents Label66 As Label
+    Friend WithEvents TextBox24 As TextBox
+    Friend WithEvents HScrollBar5 As HScrollBar
+    Friend WithEvents Button49 As Button
+    Friend WithEvents TextBox25 As TextBox
+    Friend WithEvents Label67 As Label
+End Class
