@@ -538,7 +538,7 @@ Partial Public Class Form1
         Label16.Text = CStr(kakudai) + "%"
     End Sub
 
-    Private Sub PictureBox11_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox11_Click(sender As Object, e As EventArgs) Handles PictureBox11.Click
         Dim ofd As New OpenFileDialog
         Dim csh As Image
         Dim fs As System.IO.FileStream
@@ -555,7 +555,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox12_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox12_Click(sender As Object, e As EventArgs) Handles PictureBox12.Click
         Dim ofd As New OpenFileDialog
         Dim csh As Image
         Dim fs As System.IO.FileStream
@@ -570,7 +570,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox13_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox13_Click(sender As Object, e As EventArgs) Handles PictureBox13.Click
         Dim ofd As New OpenFileDialog
         Dim csh As Image
         Dim fs As System.IO.FileStream
@@ -585,7 +585,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox14_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox14_Click(sender As Object, e As EventArgs) Handles PictureBox14.Click
         Dim ofd As New OpenFileDialog
         Dim csh As Image
         Dim fs As System.IO.FileStream
@@ -600,7 +600,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox15_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox15_Click(sender As Object, e As EventArgs) Handles PictureBox15.Click
         Dim ofd As New OpenFileDialog
         Dim csh As Image
         Dim fs As System.IO.FileStream

@@ -63,7 +63,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox19.Click
 
 
         Dim ofd As New OpenFileDialog()
@@ -87,7 +87,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button13_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button13_Click_1(sender As Object, e As EventArgs) Handles Button13.Click
         If Button6.Enabled = False Then Exit Sub
         ' The fill starts again from the clean render, so an earlier texture fill is not filled
         ' over.
@@ -172,7 +172,7 @@ Partial Public Class Form1
         Button13.Text = "変換"
     End Sub
 
-    Private Sub Button14_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Click
 
         ' Clearing soushoku marks the canvas as holding the plain render again.
         soushoku = False
@@ -186,7 +186,7 @@ Partial Public Class Form1
         g.Dispose()
     End Sub
 
-    Private Sub Button15_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim cd As New ColorDialog
 
         cd.Color = Button1.BackColor
@@ -228,7 +228,7 @@ Partial Public Class Form1
         cd.Dispose()
     End Sub
 
-    Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
         If RichTextBox1.Text = "" Then
             ' Once the box is emptied, new typing starts again with the base font and the Button15
             ' colour.
@@ -245,7 +245,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button18_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button18.Click
 
         RichTextBox1.Focus()
 
@@ -269,7 +269,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button19_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button19.Click
         Dim cd As New ColorDialog
 
         cd.Color = Button1.BackColor
@@ -310,7 +310,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button17_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
 
         RichTextBox2.Clear()
         ' The work is done on the RichTextBox2 copy, and the result is copied back in one step.
@@ -341,7 +341,7 @@ Partial Public Class Form1
         RichTextBox1.Focus()
     End Sub
 
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         If RichTextBox1.Height = 146 Then
             RichTextBox1.Height = 540
             PictureBox22.Height = 540
@@ -359,7 +359,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
 
         If TextBox7.Text = "" Then TextBox7.Text = "0" : TextBox7.Refresh()
 
@@ -666,7 +666,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
         Dim cff As Integer = CInt(Val(TextBox6.Text))
         ' Sizes are capped at 340. Values below 1, including non-numeric text (Val gives 0), leave
         ' the font unchanged.
@@ -682,7 +682,8 @@ Partial Public Class Form1
     Private Sub fsizechange()
         Dim flciked As Single
 
-        If Single.TryParse(CStr(CInt(TextBox6.Text)), flciked) = True Then
+        ' Mono's RichTextBox gives no SelectionFont for a selection that mixes sizes.
+        If Single.TryParse(CStr(CInt(TextBox6.Text)), flciked) = True And RichTextBox1.SelectionFont IsNot Nothing Then
 
             Dim fnt As Font = New Font(RichTextBox1.SelectionFont.FontFamily, flciked, RichTextBox1.SelectionFont.Style)
 
@@ -800,7 +801,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBox7_Click(sender As Object, e As EventArgs)
+    Private Sub TextBox7_Click(sender As Object, e As EventArgs) Handles TextBox7.Click
 
 
         TextBox7.SelectAll()
@@ -808,12 +809,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TextBox7_Enter(sender As Object, e As EventArgs)
+    Private Sub TextBox7_Enter(sender As Object, e As EventArgs) Handles TextBox7.Enter
         TextBox7.SelectAll()
     End Sub
 
 
-    Private Sub ComboBox22_SelectedIndexChanged_1(sender As Object, e As EventArgs)
+    Private Sub ComboBox22_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ComboBox22.SelectedIndexChanged
         cmbset()
         RichTextBox1.Focus()
     End Sub
@@ -847,7 +848,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
 
         '文字を大きくに変更

@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' must be larger than 2 points. TextBox6 ends up showing the size of the last character
     ''' changed.
     ''' </summary>
-    Private Sub Button8_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button8_Click_1(sender As Object, e As EventArgs) Handles Button8.Click
         Dim i As Integer
         For i = 0 To RichTextBox1.Text.Length - 1
             RichTextBox1.Select(i, 1)
@@ -32,7 +32,7 @@ Partial Public Class Form1
     ''' Lines are written in the order name, size, style, text colour, back colour, ComboBox22
     ''' index, and whatever reads fontset.dat must use the same order.
     ''' </summary>
-    Private Sub Button22_Click(sender As Object, e As EventArgs)
+    Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
         '詳細設定保存
         File.Delete(Application.StartupPath & "\fontset.dat")
         Dim enc As Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
@@ -45,13 +45,13 @@ Partial Public Class Form1
         sw.WriteLine(ComboBox22.SelectedIndex)
         sw.Close()
     End Sub
-    Private Sub TextBox6_Click(sender As Object, e As EventArgs)
+    Private Sub TextBox6_Click(sender As Object, e As EventArgs) Handles TextBox6.Click
         TextBox6.SelectAll()
     End Sub
     ''' <summary>
     ''' Enabled while Button16 is held down, so the selection keeps growing by 1 point per tick.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         If RichTextBox1.SelectionLength = 0 Then
             RichTextBox1.SelectAll()
         End If
@@ -70,14 +70,14 @@ Partial Public Class Form1
         RichTextBox1.Select(sst, ssl)
         RichTextBox1.Focus()
     End Sub
-    Private Sub TextBox6_Enter(sender As Object, e As EventArgs)
+    Private Sub TextBox6_Enter(sender As Object, e As EventArgs) Handles TextBox6.Enter
         TextBox6.SelectAll()
     End Sub
     ''' <summary>
     ''' Shrinking counterpart of Timer1_Tick, enabled while Button17 is held. Each tick takes 1
     ''' point from every character, and Font needs the result to stay above zero.
     ''' </summary>
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         If RichTextBox1.SelectionLength = 0 Then
             RichTextBox1.SelectAll()
         End If
@@ -92,13 +92,13 @@ Partial Public Class Form1
         RichTextBox1.Select(sst, ssl)
         RichTextBox1.Focus()
     End Sub
-    Private Sub Button16_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button16_MouseDown(sender As Object, e As MouseEventArgs) Handles Button16.MouseDown
         Timer1.Enabled = True
     End Sub
-    Private Sub Button16_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Button16_MouseUp(sender As Object, e As MouseEventArgs) Handles Button16.MouseUp
         Timer1.Enabled = False
     End Sub
-    Private Sub Button16_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button16_Click_1(sender As Object, e As EventArgs) Handles Button16.Click
         'RichTextBox1から。
         RichTextBox2.Clear()
         ' Works on a copy in RichTextBox2 and copies the RTF back, so the per-character selections
@@ -121,7 +121,7 @@ Partial Public Class Form1
         RichTextBox1.Select(sst, ssl)
         RichTextBox1.Focus()
     End Sub
-    Private Sub PictureBox26_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox26_Click(sender As Object, e As EventArgs) Handles PictureBox26.Click
         Dim myDialog As New ColorDialog
         ''最初に選択されている色を設定
         myDialog.Color = Button1.BackColor
@@ -722,11 +722,11 @@ Partial Public Class Form1
     Private Sub Label17_Click(sender As Object, e As EventArgs) Handles Label17.Click
     End Sub
 
-    Private Sub Button17_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button17_MouseDown(sender As Object, e As MouseEventArgs) Handles Button17.MouseDown
         Timer2.Enabled = True
     End Sub
 
-    Private Sub Button17_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Button17_MouseUp(sender As Object, e As MouseEventArgs) Handles Button17.MouseUp
         Timer2.Enabled = False
     End Sub
     Private Sub Button26_Click(sender As Object, e As EventArgs) Handles Button26.Click

@@ -11,6 +11,10 @@ Public Module TestForm
                 saved(name) = File.ReadAllBytes(name)
             Next
         End If
+        ' Mono keeps the fonts it has measured with kerning in a static table, and a second
+        ' window in the same process trips over the first one's entries: start it empty.
+        CType(GetType(RichTextBox).Assembly.GetType("System.Windows.Forms.Line").GetField("kerning_fonts",
+            Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Hashtable).Clear()
         Dim f = CybeVia.My.MyProject.Forms.Form1
         f.Show()
         Return f
