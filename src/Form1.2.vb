@@ -155,6 +155,9 @@ Partial Public Class Form1
         RichTextBox2.Width = 1880
         RichTextBox2.Height = 1080
         RichTextBox2.BackColor = Color.Green
+        ' Mono's Rtf leaves out a text colour equal to the box's ForeColor, so the copies share it.
+        RichTextBox2.ForeColor = RichTextBox1.ForeColor
+        RichTextBox3.ForeColor = RichTextBox1.ForeColor
 
         ComboBox23.SelectedIndex = 0
         ComboBox24.SelectedIndex = 0
@@ -443,7 +446,7 @@ Partial Public Class Form1
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
 
-        If TextBox7.Text = 0 Then TextBox7.Text = "0"
+        If TextBox7.Text = "" Then TextBox7.Text = "0"
         ' These buttons stay disabled until rendering ends. DoEvents between rows can otherwise
         ' dispatch a second click mid-render.
         Button6.Enabled = False
@@ -457,6 +460,8 @@ Partial Public Class Form1
         'テキスト枠
         For i = 0 To 4
             testPicture(i).Image = PictureBox1.Image
+            testPicture(i).Width = gazo_x
+            testPicture(i).Height = gazo_y
             ' Widths are clamped to 1..100 before use. Under Option Strict Off the text is
             ' compared numerically, and text that is not a number throws.
             If testText(i).Text < 1 Then
@@ -491,6 +496,8 @@ Partial Public Class Form1
             PictureBox4.Height = gazo_y
             PictureBox53.Width = gazo_x
             PictureBox53.Height = gazo_y
+            PictureBox3.Width = gazo_x
+            PictureBox3.Height = gazo_y
 
             shiro()
             PictureBox3.Image = PictureBox4.Image
@@ -567,6 +574,8 @@ Partial Public Class Form1
 
         '重ね順設定
         Dim i2 As Integer
+        ' The stack starts from the text, not from the last row's layer left in PictureBox4.
+        PictureBox4.Image = PictureBox18.Image
         ' Rows are stacked from 4 down to 0, so row 0 is drawn last and ends on top.
         For i2 = 4 To 0 Step -1
             Zenkasane(i2)

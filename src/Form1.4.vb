@@ -444,6 +444,8 @@ Partial Public Class Form1
                 RichTextBox2.Rtf = RichTextBox3.SelectedRtf
 
                 RichTextBox3.SelectionStart = 0
+                ' Mono leaves the caret after the trailing paragraphs of the new Rtf.
+                RichTextBox2.SelectionStart = 0
 
                 Select Case ComboBox22.SelectedIndex
                     Case 0
@@ -654,9 +656,21 @@ Partial Public Class Form1
         ' PrintWindow draws the control into the bitmap's device context. The HDC must be released
         ' before the Graphics is used or disposed.
         Dim hdc As IntPtr = g.GetHdc()
-        PrintWindow(ctrl.Handle, hdc, 0)
+        Dim printed As Boolean = False
+        Try
+            printed = PrintWindow(ctrl.Handle, hdc, 0)
+        Catch ex As EntryPointNotFoundException
+        End Try
         g.ReleaseHdc(hdc)
         g.Dispose()
+        ' Without User32 (Mono), the control draws itself and then each child, since DrawToBitmap
+        ' there leaves out the children.
+        If Not printed Then
+            ctrl.DrawToBitmap(bmpDesktop, New Rectangle(0, 0, ctrl.Width, ctrl.Height))
+            For Each child As Control In ctrl.Controls
+                child.DrawToBitmap(bmpDesktop, child.Bounds)
+            Next
+        End If
 
         Return bmpDesktop
     End Function
