@@ -353,8 +353,9 @@ Partial Public Class Form1
         sfd.InitialDirectory = hdir
         If sfd.ShowDialog() = DialogResult.OK Then
             ' TextBox19's text is put in front of the chosen file name inside the chosen folder.
-            ' For example, out\a.png with a prefix of x_ becomes out\x_a.png.
-            sfd.FileName = System.IO.Path.GetDirectoryName(sfd.FileName) + "\" + TextBox19.Text + System.IO.Path.GetFileName(sfd.FileName)
+            ' For example, out\a.png with a prefix of x_ becomes out\x_a.png. Path.Combine joins
+            ' them with the system's separator, which Image.Save needs under Mono.
+            sfd.FileName = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), TextBox19.Text + System.IO.Path.GetFileName(sfd.FileName))
             Button9.Enabled = False
 
             Button9.Text = "画像作成中"
@@ -370,7 +371,7 @@ Partial Public Class Form1
             ' The RichTextBox is saved beside the image under the same name with "r" appended, for
             ' example x_a.pngr.
             RichTextBox1.SaveFile(sfd.FileName + "r", RichTextBoxStreamType.RichText)
-            nama = System.IO.Path.GetDirectoryName(sfd.FileName) + "\" + System.IO.Path.GetFileNameWithoutExtension(sfd.FileName)
+            nama = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileNameWithoutExtension(sfd.FileName))
             ' Index 0, or any index not listed, saves only the main PNG. Each layout routine runs
             ' before its _1/_2 files are saved from PictureBox31 and 32.
             Select Case ComboBox26.SelectedIndex

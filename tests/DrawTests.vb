@@ -15,7 +15,7 @@ Public Class DrawTests
         Return Rectangle.FromLTRB(left, top, left + 1, bottom)
     End Function
 
-    Private Shared Sub SetRows(f As CybeVia.Form1, ParamArray rows As Object())
+    Friend Shared Sub SetRows(f As CybeVia.Form1, ParamArray rows As Object())
         Dim combos = {f.ComboBox1, f.ComboBox2, f.ComboBox3, f.ComboBox4, f.ComboBox5}
         Dim colours = {f.Button1, f.Button2, f.Button3, f.Button4, f.Button5}
         Dim widths = {f.TextBox1, f.TextBox2, f.TextBox3, f.TextBox4, f.TextBox5}
