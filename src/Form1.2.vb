@@ -456,6 +456,8 @@ Partial Public Class Form1
         Dim i As Integer
 
         PictureBox4.Image = PictureBox18.Image
+        PictureBox4.Width = gazo_x
+        PictureBox4.Height = gazo_y
 
         'テキスト枠
         For i = 0 To 4

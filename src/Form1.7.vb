@@ -435,15 +435,16 @@ Partial Public Class Form1
             Dim pngname As String
             Do
                 RichTextBox1.Clear()
-                ' Collects consecutive non-blank lines into one caption joined by carriage
-                ' returns; a blank line or end of file ends the block. ReadLine returns Nothing at
+                ' Collects consecutive non-blank lines into one caption joined by line feeds
+                ' (Mono's RichTextBox drops a lone carriage return); a blank line or end of file
+                ' ends the block. ReadLine returns Nothing at
                 ' end of file, and Nothing compares equal to "" here, so it is neither appended
                 ' nor looped on.
                 Do
                     tmp = sr.ReadLine
                     svname = RichTextBox1.Text
                     If svname <> "" Then
-                        svname = svname & Chr(&HD)
+                        svname = svname & vbLf
                     End If
                     If tmp <> "" Then
                         RichTextBox1.Text = svname & tmp
@@ -487,7 +488,7 @@ Partial Public Class Form1
                     ' Four-digit zero padding: cnt 7 with prefix "cap" gives cap0007.png and
                     ' cap0007.pngr. Above 9999 only the last four digits remain, so cnt 10001
                     ' reuses "0001". Str puts a leading space before positive numbers, hence Trim.
-                    pngname = hdir & TextBox19.Text & Strings.Right("0000" & Trim(Str(cnt)), 4)
+                    pngname = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(OpenFile1.FileName), TextBox19.Text & Strings.Right("0000" & Trim(Str(cnt)), 4))
                     bimg.Save(pngname & ".png", System.Drawing.Imaging.ImageFormat.Png)
                     ' The rich-text sidecar is the PNG name plus "r", the same rule Button34_Click
                     ' uses to find it again.

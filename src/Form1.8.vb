@@ -54,7 +54,6 @@ Partial Public Class Form1
                 ' Blank lines before a block are skipped, so each block starts at its first line
                 ' of text.
                 While RichTextBox1.Lines(RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart)).Length = 0
-                    scm = scm + 1
                     RichTextBox1.SelectionStart = RichTextBox1.SelectionStart + 1
                 End While
                 Do
@@ -69,7 +68,6 @@ Partial Public Class Form1
                 RichTextBox3.Rtf = RichTextBox1.SelectedRtf
                 num = num + 1
                 lll = RichTextBox1.SelectionStart
-                scm = RichTextBox1.SelectionLength
                 Form2.Label2.Text = RichTextBox3.Text
                 Form2.Label3.Text = Str(num)
                 ikc = True
@@ -91,7 +89,7 @@ Partial Public Class Form1
                 ' The number is padded to four digits: prefix "T" and num 12 give "T0012". Str
                 ' puts a leading space on positive numbers, which Trim removes. From 10000 on,
                 ' only the last four digits are kept.
-                savefname = hdir + TextBox19.Text + Strings.Right("0000" + Trim(Str(num)), 4)
+                savefname = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(SFDIalog.FileName), TextBox19.Text + Strings.Right("0000" + Trim(Str(num)), 4))
                 '画像を指定したフォーマットで保存
                 tcopy.Save(savefname + ".png", System.Drawing.Imaging.ImageFormat.Png)
                 ' The formatted text is saved beside the PNG under the same base name.
@@ -129,6 +127,9 @@ Partial Public Class Form1
         End If
 
         If ret = System.Windows.Forms.DialogResult.Yes Or System.Windows.Forms.DialogResult.No Then
+            ' Mono's RichTextBox keeps a caret past the end through Clear, and the TextChanged
+            ' that Clear raises then fails to read SelectionFont.
+            RichTextBox1.Select(0, 0)
             RichTextBox1.Clear()
             Button48.Visible = False
             Button43.Visible = True
