@@ -5,12 +5,13 @@
 Public Module TestForm
     Private ReadOnly saved As New Dictionary(Of String, Byte())
 
-    Public Function Open() As CybeVia.Form1
+    Public Function Open(Optional prepare As Action = Nothing) As CybeVia.Form1
         If saved.Count = 0 Then
             For Each name In Directory.GetFiles(Application.StartupPath, "*.dat")
                 saved(name) = File.ReadAllBytes(name)
             Next
         End If
+        If prepare IsNot Nothing Then prepare()
         ' Mono keeps the fonts it has measured with kerning in a static table, and a second
         ' window in the same process trips over the first one's entries: start it empty.
         CType(GetType(RichTextBox).Assembly.GetType("System.Windows.Forms.Line").GetField("kerning_fonts",
