@@ -97,6 +97,8 @@ Partial Public Class Form1
         Button13.Refresh()
 
         PictureBox20.Image = PictureBox19.Image
+        PictureBox20.Width = PictureBox20.Image.Width
+        PictureBox20.Height = PictureBox20.Image.Height
 
         Dim i As Integer, j As Integer
         Dim bmp1 As Bitmap = CType(PictureBox18.Image, Bitmap)
@@ -177,6 +179,8 @@ Partial Public Class Form1
         ' Clearing soushoku marks the canvas as holding the plain render again.
         soushoku = False
 
+        PictureBox2.Width = gazo_x
+        PictureBox2.Height = gazo_y
         Dim bmp As New Bitmap(PictureBox2.Width, PictureBox2.Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim img As Image = PictureBox1.Image

@@ -246,6 +246,8 @@ Partial Public Class Form1
             Dim y As Integer
             ' The gradient preview becomes the image sampled in the second pass.
             PictureBox20.Image = PictureBox24.Image
+            PictureBox20.Width = PictureBox20.Image.Width
+            PictureBox20.Height = PictureBox20.Image.Height
             '元画像
             Dim sbmp As System.Drawing.Bitmap
             sbmp = PictureBox18.Image
