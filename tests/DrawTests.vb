@@ -126,6 +126,16 @@ Public Class DrawTests
             Assert.Equal(Color.FromArgb(255, 255, 255, 255).ToArgb(), Decorated(f, LeftOfInk(f, -2)).ToArgb())
             Assert.Equal(0, Decorated(f, LeftOfInk(f, 20)).A)
 
+            ' With its check box on, a row takes its colours from its picture instead.
+            f.PictureBox11.Image = New Bitmap(4, 4)
+            Using g = Graphics.FromImage(f.PictureBox11.Image)
+                g.Clear(Color.FromArgb(0, 255, 0))
+            End Using
+            f.CheckBox1.Checked = True
+            f.Button6.PerformClick()
+            Assert.Equal(Color.FromArgb(255, 0, 255, 0).ToArgb(), Decorated(f, near).ToArgb())
+            f.CheckBox1.Checked = False
+
             SetRows(f, 1, Color.FromArgb(255, 0, 0), 3)
             f.Button6.PerformClick()
             ' libgdiplus draws a half-transparent 255 back as 254.
@@ -197,6 +207,9 @@ Public Class DrawTests
             Assert.Equal(1920 * 5, f.PictureBox5.Width)
             f.Button11.PerformClick()
             Assert.Equal("450%", f.Label16.Text)
+            GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(f.PictureBox5, {New MouseEventArgs(MouseButtons.None, 0, 900, 450, 0)})
+            Assert.Equal("座標 200 : 100", f.Label47.Text)
         Finally
             TestForm.Close(f)
         End Try
