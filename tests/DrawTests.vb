@@ -207,8 +207,7 @@ Public Class DrawTests
             Assert.Equal(1920 * 5, f.PictureBox5.Width)
             f.Button11.PerformClick()
             Assert.Equal("450%", f.Label16.Text)
-            GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(f.PictureBox5, {New MouseEventArgs(MouseButtons.None, 0, 900, 450, 0)})
+            PanelTests.Raise(f.PictureBox5, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 900, 450, 0))
             Assert.Equal("座標 200 : 100", f.Label47.Text)
         Finally
             TestForm.Close(f)

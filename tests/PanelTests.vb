@@ -1,5 +1,6 @@
 Public Class PanelTests
-    Private Shared Sub Raise(control As Control, name As String, e As EventArgs)
+    ''' <summary>Raises a control's event as the mouse does, through its protected On... method.</summary>
+    Friend Shared Sub Raise(control As Control, name As String, e As EventArgs)
         GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
     End Sub
 

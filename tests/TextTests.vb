@@ -8,24 +8,24 @@ Public Class TextTests
         Return result
     End Function
 
+    ''' <summary>"AB" at 20 and 30 points, all selected.</summary>
+    Private Shared Sub SelectTwoSizes(f As CybeVia.Form1)
+        f.RichTextBox1.Text = "AB"
+        f.RichTextBox1.Select(0, 1)
+        f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 20)
+        f.RichTextBox1.Select(1, 1)
+        f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 30)
+        f.RichTextBox1.SelectAll()
+    End Sub
+
     <Fact>
     Public Sub Size_buttons_step_every_selected_character_by_one_point()
         Dim f = TestForm.Open()
         Try
-            f.RichTextBox1.Text = "AB"
-            f.RichTextBox1.Select(0, 1)
-            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 20)
-            f.RichTextBox1.Select(1, 1)
-            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 30)
-            f.RichTextBox1.SelectAll()
+            SelectTwoSizes(f)
             f.Button16.PerformClick()
             Assert.Equal({21.0F, 31.0F}, Sizes(f.RichTextBox1).Take(2).ToArray())
-            f.RichTextBox1.Text = "AB"
-            f.RichTextBox1.Select(0, 1)
-            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 20)
-            f.RichTextBox1.Select(1, 1)
-            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 30)
-            f.RichTextBox1.SelectAll()
+            SelectTwoSizes(f)
             f.Button17.PerformClick()
             Assert.Equal({19.0F, 29.0F}, Sizes(f.RichTextBox1).Take(2).ToArray())
         Finally
@@ -92,8 +92,7 @@ Public Class TextTests
             f.RichTextBox1.Text = "ABC"
             f.Button38.BackColor = Color.FromArgb(10, 200, 30)
             f.RichTextBox1.Select(1, 1)
-            GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(f.Button38, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+            PanelTests.Raise(f.Button38, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
             f.RichTextBox1.Select(1, 1)
             Assert.Equal(Color.FromArgb(10, 200, 30).ToArgb(), f.RichTextBox1.SelectionColor.ToArgb())
             f.RichTextBox1.Select(0, 1)
