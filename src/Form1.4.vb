@@ -235,7 +235,8 @@ Partial Public Class Form1
     Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
         If RichTextBox1.Text = "" Then
             ' Once the box is emptied, new typing starts again with the base font and the Button15
-            ' colour.
+            ' colour. (Mono's Undo to an empty box leaves the caret where the text was.)
+            RichTextBox1.Select(0, 0)
             RichTextBox1.SelectionFont = RichTextBox1.Font
             TextBox6.Text = CStr(RichTextBox1.Font.Size)
 
@@ -315,34 +316,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button17_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
-
-        RichTextBox2.Clear()
-        ' The work is done on the RichTextBox2 copy, and the result is copied back in one step.
-        RichTextBox2.Rtf = RichTextBox1.Rtf
-
-        If RichTextBox1.SelectionLength = 0 Then RichTextBox1.SelectAll()
-
-        Dim i0 As Integer = RichTextBox1.SelectionStart
-        Dim n As Integer = RichTextBox1.SelectionLength
-
-
-        ' Sizes are changed one character at a time, because SelectionFont is Nothing when a
-        ' selection mixes fonts. Each character keeps its own family and style.
-        For i As Integer = i0 To i0 + n - 1
-            RichTextBox2.Select(i, 1)
-
-
-            RichTextBox2.SelectionFont = New System.Drawing.Font(RichTextBox2.SelectionFont.FontFamily, RichTextBox2.SelectionFont.Size - 1, RichTextBox2.SelectionFont.Style)
-
-        Next
-
-        ' This shows the size of the last character changed.
-        TextBox6.Text = CStr(RichTextBox2.SelectionFont.Size)
-
-        RichTextBox1.Rtf = RichTextBox2.Rtf
-        RichTextBox1.Select(i0, n)
-
-        RichTextBox1.Focus()
+        ' One tick's work on RichTextBox1 itself: Mono's RichTextBox does not keep fonts through
+        ' an Rtf copy to RichTextBox2 and back.
+        Timer2_Tick(sender, e)
     End Sub
 
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click

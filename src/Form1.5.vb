@@ -99,27 +99,9 @@ Partial Public Class Form1
         Timer1.Enabled = False
     End Sub
     Private Sub Button16_Click_1(sender As Object, e As EventArgs) Handles Button16.Click
-        'RichTextBox1から。
-        RichTextBox2.Clear()
-        ' Works on a copy in RichTextBox2 and copies the RTF back, so the per-character selections
-        ' happen off screen. The indexes match because both boxes hold the same RTF.
-        RichTextBox2.Rtf = RichTextBox1.Rtf
-        If RichTextBox1.SelectionLength = 0 Then
-            RichTextBox1.SelectAll()
-        End If
-        Dim sst As Integer = RichTextBox1.SelectionStart
-        Dim ssl As Integer = RichTextBox1.SelectionLength
-        Dim ai As Integer
-        For ai = sst To sst + ssl - 1
-            RichTextBox2.Select(ai, 1)
-            RichTextBox2.SelectionFont = New Font(RichTextBox2.SelectionFont.FontFamily, RichTextBox2.SelectionFont.Size + 1, RichTextBox2.SelectionFont.Style)
-        Next
-        TextBox6.Text = RichTextBox2.SelectionFont.Size
-        ' Copying back replaces RichTextBox1's content, so the saved range is selected again
-        ' afterwards.
-        RichTextBox1.Rtf = RichTextBox2.Rtf
-        RichTextBox1.Select(sst, ssl)
-        RichTextBox1.Focus()
+        ' One tick's work on RichTextBox1 itself: Mono's RichTextBox does not keep fonts through
+        ' an Rtf copy to RichTextBox2 and back.
+        Timer1_Tick(sender, e)
     End Sub
     Private Sub PictureBox26_Click(sender As Object, e As EventArgs) Handles PictureBox26.Click
         Dim myDialog As New ColorDialog

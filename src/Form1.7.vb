@@ -174,10 +174,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Handles both MouseUp and Click: a left click raises both, so the colour is applied twice to
-    ''' the same selection; the right button raises only MouseUp, which opens the picker.
+    ''' Handles MouseUp only: the left button applies the colour, the right one opens the picker.
+    ''' (Mono raises a mouse Click with plain EventArgs, which this signature cannot take.)
     ''' </summary>
-    Private Sub Button36_Click(sender As Object, e As MouseEventArgs) Handles Button36.MouseUp, Button36.Click
+    Private Sub Button36_Click(sender As Object, e As MouseEventArgs) Handles Button36.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button36.BackColor
         Else
@@ -221,7 +221,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same as Button36_Click, for Button37.
     ''' </summary>
-    Private Sub Button37_Click(sender As Object, e As MouseEventArgs) Handles Button37.MouseUp, Button37.Click
+    Private Sub Button37_Click(sender As Object, e As MouseEventArgs) Handles Button37.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button37.BackColor
         Else
@@ -259,7 +259,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same as Button36_Click, for Button38.
     ''' </summary>
-    Private Sub Button38_Click(sender As Object, e As MouseEventArgs) Handles Button38.MouseUp, Button38.Click
+    Private Sub Button38_Click(sender As Object, e As MouseEventArgs) Handles Button38.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button38.BackColor
         Else
@@ -297,7 +297,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same as Button36_Click, for Button39.
     ''' </summary>
-    Private Sub Button39_Click(sender As Object, e As MouseEventArgs) Handles Button39.MouseUp, Button39.Click
+    Private Sub Button39_Click(sender As Object, e As MouseEventArgs) Handles Button39.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button39.BackColor
         Else
@@ -335,7 +335,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same as Button36_Click, for Button40.
     ''' </summary>
-    Private Sub Button40_Click(sender As Object, e As MouseEventArgs) Handles Button40.MouseUp, Button40.Click
+    Private Sub Button40_Click(sender As Object, e As MouseEventArgs) Handles Button40.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button40.BackColor
         Else
@@ -373,7 +373,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same as Button36_Click, for Button41.
     ''' </summary>
-    Private Sub Button41_Click(sender As Object, e As MouseEventArgs) Handles Button41.MouseUp, Button41.Click
+    Private Sub Button41_Click(sender As Object, e As MouseEventArgs) Handles Button41.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button41.BackColor
         Else

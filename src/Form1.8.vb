@@ -182,9 +182,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 戻るZToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 戻るZToolStripMenuItem.Click
-        ' SendKeys types into whichever control has focus, so RichTextBox1 must get focus first.
         RichTextBox1.Focus()
-        SendKeys.SendWait("^{Z}")
+        RichTextBox1.Undo()
     End Sub
 
     Private Sub 進むYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 進むYToolStripMenuItem.Click
@@ -194,7 +193,7 @@ Partial Public Class Form1
     Private Sub 全削除ToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles 全削除ToolStripMenuItem.Click
         RichTextBox1.SelectAll()
         RichTextBox1.Focus()
-        SendKeys.SendWait("{BKSP}")
+        RichTextBox1.SelectedText = ""
     End Sub
 
 

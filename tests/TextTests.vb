@@ -8,26 +8,24 @@ Public Class TextTests
         Return result
     End Function
 
-    ''' <summary>"AB" at 20 and 30 points, all selected.</summary>
-    Private Shared Sub SelectTwoSizes(f As CybeVia.Form1)
-        f.RichTextBox1.Text = "AB"
-        f.RichTextBox1.Select(0, 1)
-        f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 20)
-        f.RichTextBox1.Select(1, 1)
-        f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 30)
-        f.RichTextBox1.SelectAll()
-    End Sub
-
     <Fact>
     Public Sub Size_buttons_step_every_selected_character_by_one_point()
         Dim f = TestForm.Open()
         Try
-            SelectTwoSizes(f)
-            f.Button16.PerformClick()
-            Assert.Equal({21.0F, 31.0F}, Sizes(f.RichTextBox1).Take(2).ToArray())
-            SelectTwoSizes(f)
+            ' Mono keeps no font set on the last character alone, so the second size runs to the end.
+            f.RichTextBox1.Text = "ABC"
+            f.RichTextBox1.Select(0, 1)
+            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 20)
+            f.RichTextBox1.Select(1, 2)
+            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 30)
+            f.RichTextBox1.SelectAll()
+            For i = 1 To 5
+                f.Button16.PerformClick()
+            Next
             f.Button17.PerformClick()
-            Assert.Equal({19.0F, 29.0F}, Sizes(f.RichTextBox1).Take(2).ToArray())
+            f.Button17.PerformClick()
+            Assert.Equal({23.0F, 33.0F, 33.0F}, Sizes(f.RichTextBox1))
+            Assert.Equal("33", f.TextBox6.Text)
         Finally
             TestForm.Close(f)
         End Try
@@ -92,11 +90,32 @@ Public Class TextTests
             f.RichTextBox1.Text = "ABC"
             f.Button38.BackColor = Color.FromArgb(10, 200, 30)
             f.RichTextBox1.Select(1, 1)
+            ' Mono raises the mouse click itself with plain EventArgs.
+            f.Button38.PerformClick()
             PanelTests.Raise(f.Button38, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
             f.RichTextBox1.Select(1, 1)
             Assert.Equal(Color.FromArgb(10, 200, 30).ToArgb(), f.RichTextBox1.SelectionColor.ToArgb())
             f.RichTextBox1.Select(0, 1)
             Assert.NotEqual(Color.FromArgb(10, 200, 30).ToArgb(), f.RichTextBox1.SelectionColor.ToArgb())
+        Finally
+            TestForm.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Context_menu_undoes_and_deletes_all()
+        Dim f = TestForm.Open()
+        Try
+            f.RichTextBox1.Text = "Hello"
+            f.RichTextBox1.Select(5, 0)
+            f.RichTextBox1.SelectedText = " world"
+            f.戻るZToolStripMenuItem.PerformClick()
+            Assert.Equal("Hello", f.RichTextBox1.Text)
+            f.RichTextBox1.SelectAll()
+            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 20)
+            f.全削除ToolStripMenuItem.PerformClick()
+            Assert.Equal("", f.RichTextBox1.Text)
+            Assert.Equal(f.RichTextBox1.Font.Size, f.RichTextBox1.SelectionFont.Size)
         Finally
             TestForm.Close(f)
         End Try
