@@ -633,7 +633,7 @@ Partial Public Class Form1
         Dim opost As Integer = 0
         ' Guarantees the text ends with an empty line, so the block scan below always meets a
         ' zero-length line before running past Lines.
-        If RichTextBox1.Lines(RichTextBox1.Lines.Length - 1) <> "" Then RichTextBox1.AppendText(vbCr)
+        If RichTextBox1.Lines(RichTextBox1.Lines.Length - 1) <> "" Then RichTextBox1.AppendText(vbLf)
         RichTextBox1.SelectionStart = pos
         RichTextBox1.SelectionLength = 0
         ' With wrapping off, GetLineFromCharIndex counts the same logical lines as Lines, so the
@@ -662,7 +662,8 @@ Partial Public Class Form1
         Else
             RichTextBox1.SelectionLength = RichTextBox1.Lines(RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart)).Length
         End If
-        RichTextBox3.Rtf = RichTextBox1.SelectedRtf
+        ' Mono's Rtf of an empty selection at the end holds a line break; nothing selected is empty.
+        If RichTextBox1.SelectionLength = 0 Then RichTextBox3.Clear() Else RichTextBox3.Rtf = RichTextBox1.SelectedRtf
         ' pos and pos2 now hold the block selection, so the caret ends on the block, not where it
         ' started.
         pos = RichTextBox1.SelectionStart

@@ -10,7 +10,7 @@ Partial Public Class Form1
         If RichTextBox1.Text <> "" Then
             ' The trailing line break leaves an empty last line, so the block scan below always
             ' has a blank line to stop on after the final block.
-            If RichTextBox1.Lines(RichTextBox1.Lines.Length - 1) <> "" Then RichTextBox1.AppendText(vbCr)
+            If RichTextBox1.Lines(RichTextBox1.Lines.Length - 1) <> "" Then RichTextBox1.AppendText(vbLf)
             Dim SFDIalog As New SaveFileDialog()
             Dim savefname As String
             If savename = "" Then
@@ -77,7 +77,8 @@ Partial Public Class Form1
                 Button20.PerformClick()
                 Button20.Enabled = False
                 lll = lll + scm
-                RichTextBox1.SelectionStart = lll
+                ' Select: Mono's RichTextBox loses a length set after moving the start of a selection.
+                RichTextBox1.Select(lll, 0)
                 ''''''保存処理''''''
                 Do While ikc = True
                     Application.DoEvents()

@@ -41,13 +41,25 @@ Public Class BatchTests
             f.RichTextBox1.SelectAll()
             f.RichTextBox1.SelectionColor = Color.FromArgb(255, 255, 255)
 
+            ' Typed as a user does: no line break after the last block.
+            Dim dir = Dialogs.NewFolder()
+            f.TextBox19.Text = ""
+            Dialogs.AnswerFile(Path.Combine(dir, "render.ikr"))
+            f.Button44.PerformClick()
+            Assert.Equal("One", SavedText(Path.Combine(dir, "0001.pngr")))
+            Assert.Equal({"Two", "more"}, SavedText(Path.Combine(dir, "0002.pngr")).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
+            Assert.Equal("Three", SavedText(Path.Combine(dir, "0003.pngr")))
+            Assert.True(File.Exists(Path.Combine(dir, "0003.png")))
+            Assert.False(File.Exists(Path.Combine(dir, "0004.png")))
+
             f.RichTextBox1.Select(7, 0)
             f.Button45.PerformClick()
             Assert.Equal({"Two", "more"}, f.RichTextBox3.Text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
-
             Assert.NotEqual(0, f.saigoYhozon)
+            f.RichTextBox1.Select(f.RichTextBox1.TextLength, 0)
+            f.Button45.PerformClick()
+            Assert.Equal("そこは空行やないかい！", f.Label17.Text)
 
-            Dim dir = Dialogs.NewFolder()
             Dim ikr = Path.Combine(dir, "all.ikr")
             Dialogs.AnswerFile(ikr)
             f.Button46.PerformClick()
@@ -57,15 +69,6 @@ Public Class BatchTests
             Dialogs.AnswerFile(ikr)
             f.Button47.PerformClick()
             Assert.Equal(written.TrimEnd(), f.RichTextBox1.Text.TrimEnd())
-
-            f.TextBox19.Text = ""
-            Dialogs.AnswerFile(Path.Combine(dir, "render.ikr"))
-            f.Button44.PerformClick()
-            Assert.Equal("One", SavedText(Path.Combine(dir, "0001.pngr")))
-            Assert.Equal({"Two", "more"}, SavedText(Path.Combine(dir, "0002.pngr")).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
-            Assert.Equal("Three", SavedText(Path.Combine(dir, "0003.pngr")))
-            Assert.True(File.Exists(Path.Combine(dir, "0003.png")))
-            Assert.False(File.Exists(Path.Combine(dir, "0004.png")))
 
             Dialogs.AnswerMessage("No")
             f.Button48.PerformClick()
