@@ -317,7 +317,7 @@ Partial Public Class Form1
             ps1 = New Rectangle(saishoXhozon, saishoYhozon + i * im, shoX, im)
             ps = New Rectangle(saishoXhozon + bw, saishoYhozon + i * im, shoX - bh, im) '新しい座標
             gr.InterpolationMode = InterpolationMode.HighQualityBicubic
-            gr.DrawImage(newImage, ps, ps1, GraphicsUnit.Pixel)
+            DrawImagePart(gr, newImage, ps, ps1)
         Next
         Dim grr As Graphics = Graphics.FromImage(bmp1)
         ' The second pass reads the output of the first pass, so the horizontal and vertical warps
@@ -389,7 +389,7 @@ Partial Public Class Form1
             ps1 = New Rectangle(saishoXhozon + i * im, saishoYhozon, im, shoY)
             ps = New Rectangle(saishoXhozon + i * im, saishoYhozon + bw, im, shoY - bh)
             grr.InterpolationMode = InterpolationMode.HighQualityBicubic
-            grr.DrawImage(newImage1, ps, ps1, GraphicsUnit.Pixel)
+            DrawImagePart(grr, newImage1, ps, ps1)
 
         Next
         PictureBox5.Image = bmp1
@@ -398,6 +398,21 @@ Partial Public Class Form1
 
         PictureBox5.Refresh()
         TextBox22.Refresh()
+    End Sub
+    ''' <summary>
+    ''' Draws the src part of img scaled into dst. libgdiplus ignores the scale of
+    ''' DrawImage(image, dstRect, srcRect, unit) along a side whose length is unchanged, so the
+    ''' part is copied 1:1 into a bitmap of its own and that bitmap is drawn whole.
+    ''' </summary>
+    Friend Shared Sub DrawImagePart(g As Graphics, img As Image, dst As Rectangle, src As Rectangle)
+        ' An empty part draws nothing, as DrawImage does (the stretch preview starts at width 0).
+        If src.Width <= 0 Or src.Height <= 0 Then Exit Sub
+        Using part As New Bitmap(src.Width, src.Height)
+            Using gp As Graphics = Graphics.FromImage(part)
+                gp.DrawImage(img, New Rectangle(0, 0, src.Width, src.Height), src, GraphicsUnit.Pixel)
+            End Using
+            g.DrawImage(part, dst)
+        End Using
     End Sub
     ''' <summary>
     ''' The image is drawn into a rectangle one pixel smaller and then stretched back to full size,

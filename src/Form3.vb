@@ -114,7 +114,8 @@ Public Class Form3
                 dstRects = New Rectangle(0, fY, 1920, eY - fY)
 
                 g.InterpolationMode = InterpolationMode.HighQualityBicubic
-                g.DrawImage(img, dstRects, srcRects, GraphicsUnit.Pixel)
+                ' Through Form1.DrawImagePart: libgdiplus would keep this strip at its own width.
+                Form1.DrawImagePart(g, img, dstRects, srcRects)
 
         End Select
 

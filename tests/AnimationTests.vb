@@ -48,7 +48,15 @@ Public Class AnimationTests
             form3.TextBox2.Text = Guid.NewGuid().ToString("N")
             form3.TextBox1.Text = "5"
             Dialogs.AnswerMessage("OK")
+            ' Each exported frame is in PictureBox1 when Label1 shows its number.
+            Dim frames As New List(Of Bitmap)
+            Dim record As EventHandler = Sub() If form3.Label1.Text.Contains("/") Then frames.Add(New Bitmap(form3.PictureBox1.Image))
+            AddHandler form3.Label1.TextChanged, record
             form3.Button3.PerformClick()
+            RemoveHandler form3.Label1.TextChanged, record
+            ' Stretch: the first frame widens the middle fifth of the width five times, the last is 1:1.
+            Dim first = PanelTests.BoxOf(frames.First(), Color.White), last = PanelTests.BoxOf(frames.Last(), Color.White)
+            Assert.InRange(first.Width, 4 * last.Width, 1920)
             Dim probe As New ProcessStartInfo("ffprobe", "-v error -count_frames -select_streams v:0 -show_entries stream=codec_name,width,height,pix_fmt,nb_read_frames -of csv=p=0 """ & Path.Combine(desktop, "animation-" & form3.TextBox2.Text & ".mov") & """")
             probe.UseShellExecute = False
             probe.RedirectStandardOutput = True

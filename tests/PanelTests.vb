@@ -11,7 +11,7 @@ Public Class PanelTests
     End Sub
 
     ''' <summary>Box around the pixels of the caption that have exactly colour c.</summary>
-    Private Shared Function BoxOf(b As Bitmap, c As Color) As Rectangle
+    Friend Shared Function BoxOf(b As Bitmap, c As Color) As Rectangle
         Dim l = b.Width, t = b.Height, r = -1, bt = -1
         For y = 0 To b.Height - 1
             For x = 0 To b.Width - 1
