@@ -445,6 +445,8 @@ Partial Public Class Form1
                 'RichTextBox2にPictureBox21に出力
                 PictureBox21.Image = CaptureControl(Me.Panel4)
 
+                ' Mono can leave this selection empty unless the old one is let go first.
+                RichTextBox2.SelectionLength = 0
                 RichTextBox2.SelectionStart = 0
                 RichTextBox2.SelectionLength = RichTextBox2.TextLength
 
@@ -643,12 +645,12 @@ Partial Public Class Form1
         End Try
         g.ReleaseHdc(hdc)
         g.Dispose()
-        ' Without User32 (Mono), the control draws itself and then each child, since DrawToBitmap
-        ' there leaves out the children.
+        ' Without User32 (Mono), the control draws itself and then each shown child, since
+        ' DrawToBitmap there leaves out the children; like PrintWindow, hidden ones stay out.
         If Not printed Then
             ctrl.DrawToBitmap(bmpDesktop, New Rectangle(0, 0, ctrl.Width, ctrl.Height))
             For Each child As Control In ctrl.Controls
-                child.DrawToBitmap(bmpDesktop, child.Bounds)
+                If child.Visible Then child.DrawToBitmap(bmpDesktop, child.Bounds)
             Next
         End If
 

@@ -284,17 +284,18 @@ Partial Public Class Form1
             ' Index 0 keeps each strip's left edge, 1 moves it in by half the narrowing so the
             ' strip stays centred, and 2 moves it in by the full amount so the right edge stays
             ' put. ComboBox30 index 1 narrows lower strips more; any other index narrows upper
-            ' strips more.
+            ' strips more. ComboBox32 index 1 turns that round past the midpoint, as ComboBox33 does
+            ' in the second pass.
             Select Case ComboBox28.SelectedIndex
                 Case 0
                     bw = 0
-                    If ComboBox30.SelectedIndex = 1 Then
+                    If (ComboBox30.SelectedIndex = 1) <> (ComboBox32.SelectedIndex = 1 And i > h / 2) Then
                         bh = i
                     Else
                         bh = h - i
                     End If
                 Case 1
-                    If ComboBox30.SelectedIndex = 1 Then
+                    If (ComboBox30.SelectedIndex = 1) <> (ComboBox32.SelectedIndex = 1 And i > h / 2) Then
                         ' Assigning i / 2 to an Integer rounds halves to even, so i = 1 gives 0
                         ' and i = 3 gives 2.
                         bw = i / 2
@@ -304,7 +305,7 @@ Partial Public Class Form1
                         bh = h - i
                     End If
                 Case 2
-                    If ComboBox30.SelectedIndex = 1 Then
+                    If (ComboBox30.SelectedIndex = 1) <> (ComboBox32.SelectedIndex = 1 And i > h / 2) Then
                         bw = i
                         bh = i
                     Else

@@ -38,10 +38,10 @@ Public Class FileTests
         End Try
     End Sub
 
-    ''' <summary>Draws "Hi", saves it as dir\a.png with ComboBox26 at mode and returns dir\a.</summary>
-    Private Shared Function SaveWith(f As CybeVia.Form1, mode As Integer) As String
+    ''' <summary>Draws text, saves it as dir\a.png with ComboBox26 at mode and returns dir\a.</summary>
+    Private Shared Function SaveWith(f As CybeVia.Form1, mode As Integer, Optional text As String = "Hi") As String
         Dim dir = Dialogs.NewFolder()
-        DrawTests.Draw(f, "Hi")
+        DrawTests.Draw(f, text)
         f.TextBox19.Text = ""
         f.ComboBox26.SelectedIndex = mode
         Dialogs.AnswerFile(Path.Combine(dir, "a.png"))
@@ -65,8 +65,11 @@ Public Class FileTests
                 Next
             Next
 
+            Dim beforeSplit = caption
             name = SaveWith(f, 2)
             caption = Load(name & ".png")
+            ' The split save's hidden _1/_2 boxes stay out of the next drawing.
+            Assert.True(Same(beforeSplit, caption))
             one = Load(name & "_1.png") : two = Load(name & "_2.png")
             Assert.Equal(960, one.Width)
             For y = 0 To 1079 Step 3
@@ -109,21 +112,25 @@ Public Class FileTests
     Public Sub Per_character_mode_writes_one_numbered_image_a_character()
         Dim f = TestForm.Open()
         Try
-            Dim name = SaveWith(f, 5)
-            Dim whole = Load(name & ".png")
-            Dim first = Load(name & "_001.png"), second = Load(name & "_002.png")
-            Assert.False(File.Exists(name & "_003.png"))
-            Dim firstInk = 0, secondInk = 0
-            For y = 0 To 1079 Step 2
-                For x = 0 To 1919 Step 2
-                    Dim a = first.GetPixel(x, y).A <> 0, b = second.GetPixel(x, y).A <> 0
-                    If a Then firstInk += 1
-                    If b Then secondInk += 1
-                    If a OrElse b Then Assert.NotEqual(0, whole.GetPixel(x, y).A)
-                Next
-            Next
-            Assert.True(firstInk > 0 AndAlso secondInk > 0)
-            Assert.False(Same(first, second))
+            DrawTests.SetRows(f)
+            Dim name = SaveWith(f, 5, "ABC")
+            Assert.False(File.Exists(name & "_004.png"))
+            Dim inkX = Function(file As String) As Integer()
+                           Dim b = Load(file), left = 1920, right = -1
+                           For y = 0 To 1079 Step 2
+                               For x = 0 To 1919
+                                   If b.GetPixel(x, y).A <> 0 Then left = Math.Min(left, x) : right = Math.Max(right, x)
+                               Next
+                           Next
+                           Return {left, right}
+                       End Function
+            ' Each file holds one letter: their inks lie side by side, left to right, across the caption's.
+            Dim whole = inkX(name & ".png")
+            Dim letters = {1, 2, 3}.Select(Function(n) inkX(name & "_00" & n & ".png")).ToArray()
+            Assert.Equal(whole(0), letters(0)(0))
+            Assert.Equal(whole(1), letters(2)(1))
+            Assert.InRange(letters(1)(0), letters(0)(1) + 1, letters(1)(1))
+            Assert.InRange(letters(2)(0), letters(1)(1) + 1, letters(2)(1))
         Finally
             TestForm.Close(f)
         End Try

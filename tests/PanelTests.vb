@@ -156,28 +156,49 @@ Public Class PanelTests
         End Try
     End Sub
 
+    ''' <summary>Leftmost and rightmost ink of row y, and how many separate runs of ink it has.</summary>
+    Private Shared Function Row(b As Bitmap, y As Integer) As Integer()
+        Dim left = -1, right = -1, runs = 0, inside = False
+        For x = 0 To b.Width - 1
+            Dim ink = b.GetPixel(x, y).A > 128
+            If ink AndAlso Not inside Then runs += 1
+            If ink Then
+                right = x
+                If left < 0 Then left = x
+            End If
+            inside = ink
+        Next
+        Return {left, right, runs}
+    End Function
+
     <Fact>
     Public Sub Warp_squeezes_the_text_inside_its_bounds()
         Dim f = TestForm.Open()
         Try
             DrawTests.SetRows(f)
-            DrawTests.Draw(f, "Hello")
+            ' Three lines, so that the caption is taller than the warp's 101 strips.
+            DrawTests.Draw(f, "Hello" & vbLf & "Hello" & vbLf & "Hello")
             Dim plain As New Bitmap(f.PictureBox5.Image)
-            f.TextBox22.Text = "5"
-            f.TextBox23.Text = "5"
-            Dim warped As Bitmap = CType(f.PictureBox5.Image, Bitmap)
-            Dim bounds = Rectangle.FromLTRB(f.saishoXhozon, f.saishoYhozon, f.saigoXhozon + 1, f.saigoYhozon + 1)
-            Dim ink = 0, differs = False
-            For y = 0 To warped.Height - 1 Step 2
-                For x = 0 To warped.Width - 1 Step 2
-                    Dim c = warped.GetPixel(x, y)
-                    If Not bounds.Contains(x, y) Then Assert.Equal(0, c.A)
-                    If c.A <> 0 Then ink += 1
-                    If c.ToArgb() <> plain.GetPixel(x, y).ToArgb() Then differs = True
-                Next
-            Next
-            Assert.True(ink > 0)
-            Assert.True(differs)
+            Dim top = f.saishoYhozon + 8, bottom = f.saigoYhozon - 8
+            f.TextBox22.Text = "100"
+            Dim warped As New Bitmap(f.PictureBox5.Image)
+            ' A top row is squeezed towards the left edge, every letter still in it.
+            Dim p = Row(plain, top), w = Row(warped, top)
+            Assert.Equal(p(0), w(0))
+            Assert.Equal(p(2), w(2))
+            Assert.InRange(w(1), p(0) + (p(1) - p(0)) \ 4, p(1) - 10)
+            ' 折り返し narrows the lower half again, so the width peaks in between.
+            Dim unfolded = Row(warped, bottom)
+            f.ComboBox32.SelectedIndex = 1
+            Dim folded As New Bitmap(f.PictureBox5.Image)
+            Assert.Equal(w, Row(folded, top))
+            Assert.InRange(Row(folded, bottom)(1), 0, unfolded(1) - 10)
+            Dim dir = Dialogs.NewFolder()
+            Dialogs.AnswerFile(Path.Combine(dir, "w.png"))
+            f.Button9.PerformClick()
+            Using saved As New Bitmap(Path.Combine(dir, "w.png"))
+                Assert.Equal(Row(folded, bottom), Row(saved, bottom))
+            End Using
         Finally
             TestForm.Close(f)
         End Try
