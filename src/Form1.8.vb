@@ -128,9 +128,6 @@ Partial Public Class Form1
         End If
 
         If ret = System.Windows.Forms.DialogResult.Yes Or System.Windows.Forms.DialogResult.No Then
-            ' Mono's RichTextBox keeps a caret past the end through Clear, and the TextChanged
-            ' that Clear raises then fails to read SelectionFont.
-            RichTextBox1.Select(0, 0)
             RichTextBox1.Clear()
             Button48.Visible = False
             Button43.Visible = True
