@@ -1,18 +1,19 @@
 Public Class DrawTests
-    ''' <summary>Rows of opaque pixels: first and last, and the leftmost column.</summary>
-    Private Shared Function Extent(img As Image) As Rectangle
+    ''' <summary>First and last rows and columns that hold a pixel that is not fully transparent.</summary>
+    Friend Shared Function Extent(img As Image) As Rectangle
         Dim b As Bitmap = CType(img, Bitmap)
-        Dim top = -1, bottom = -1, left = b.Width
+        Dim top = -1, bottom = -1, left = b.Width, right = -1
         For y = 0 To b.Height - 1
             For x = 0 To b.Width - 1
                 If b.GetPixel(x, y).A <> 0 Then
                     If top < 0 Then top = y
                     bottom = y
                     If x < left Then left = x
+                    If x > right Then right = x
                 End If
             Next
         Next
-        Return Rectangle.FromLTRB(left, top, left + 1, bottom)
+        Return Rectangle.FromLTRB(left, top, right, bottom)
     End Function
 
     Friend Shared Sub SetRows(f As CybeVia.Form1, ParamArray rows As Object())

@@ -115,22 +115,13 @@ Public Class FileTests
             DrawTests.SetRows(f)
             Dim name = SaveWith(f, 5, "ABC")
             Assert.False(File.Exists(name & "_004.png"))
-            Dim inkX = Function(file As String) As Integer()
-                           Dim b = Load(file), left = 1920, right = -1
-                           For y = 0 To 1079 Step 2
-                               For x = 0 To 1919
-                                   If b.GetPixel(x, y).A <> 0 Then left = Math.Min(left, x) : right = Math.Max(right, x)
-                               Next
-                           Next
-                           Return {left, right}
-                       End Function
             ' Each file holds one letter: their inks lie side by side, left to right, across the caption's.
-            Dim whole = inkX(name & ".png")
-            Dim letters = {1, 2, 3}.Select(Function(n) inkX(name & "_00" & n & ".png")).ToArray()
-            Assert.Equal(whole(0), letters(0)(0))
-            Assert.Equal(whole(1), letters(2)(1))
-            Assert.InRange(letters(1)(0), letters(0)(1) + 1, letters(1)(1))
-            Assert.InRange(letters(2)(0), letters(1)(1) + 1, letters(2)(1))
+            Dim whole = DrawTests.Extent(Load(name & ".png"))
+            Dim letters = {1, 2, 3}.Select(Function(n) DrawTests.Extent(Load(name & "_00" & n & ".png"))).ToArray()
+            Assert.Equal(whole.Left, letters(0).Left)
+            Assert.Equal(whole.Right, letters(2).Right)
+            Assert.InRange(letters(1).Left, letters(0).Right + 1, letters(1).Right)
+            Assert.InRange(letters(2).Left, letters(1).Right + 1, letters(2).Right)
         Finally
             TestForm.Close(f)
         End Try
