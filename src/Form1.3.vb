@@ -74,6 +74,7 @@ Partial Public Class Form1
         Dim ypos As Single = 0
 
         pic22p.BeginAccess()
+        pic5p.BeginAccess()
 
         ' Bounds come from PictureBox4 but reads go to PictureBox2's image, so both must be at
         ' least this size.
@@ -353,9 +354,13 @@ Partial Public Class Form1
         sfd.InitialDirectory = hdir
         If sfd.ShowDialog() = DialogResult.OK Then
             ' TextBox19's text is put in front of the chosen file name inside the chosen folder.
-            ' For example, out\a.png with a prefix of x_ becomes out\x_a.png. Path.Combine joins
-            ' them with the system's separator, which Image.Save needs under Mono.
-            sfd.FileName = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), TextBox19.Text + System.IO.Path.GetFileName(sfd.FileName))
+            ' For example, out\a.png with a prefix of x_ becomes out\x_a.png, and out\x_a.png stays
+            ' as it is. Path.Combine joins them with the system's separator, which Image.Save
+            ' needs under Mono. The dialog asked about overwriting the unprefixed name only, so an
+            ' existing prefixed file is asked about here.
+            Dim prefixed As Boolean = Not System.IO.Path.GetFileName(sfd.FileName).StartsWith(TextBox19.Text)
+            sfd.FileName = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), If(prefixed, TextBox19.Text, "") + System.IO.Path.GetFileName(sfd.FileName))
+            If prefixed AndAlso File.Exists(sfd.FileName) AndAlso MessageBox.Show(sfd.FileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
             Button9.Enabled = False
 
             Button9.Text = "画像作成中"
@@ -423,7 +428,7 @@ Partial Public Class Form1
         If ofd.ShowDialog() = DialogResult.OK Then
             pngname = ofd.FileName
             fs = New System.IO.FileStream(pngname, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            csh = Image.FromStream(fs)
+            csh = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox2.Image = csh
             PictureBox1.Image = csh
@@ -550,7 +555,7 @@ Partial Public Class Form1
             ' any of them.
             sgazou = System.IO.Path.GetDirectoryName(ofd.FileName) + "\"
             fs = New System.IO.FileStream(ofd.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            csh = Image.FromStream(fs)
+            csh = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox11.Image = csh
         End If
@@ -565,7 +570,7 @@ Partial Public Class Form1
         If ofd.ShowDialog() = DialogResult.OK Then
             sgazou = System.IO.Path.GetDirectoryName(ofd.FileName) + "\"
             fs = New System.IO.FileStream(ofd.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            csh = Image.FromStream(fs)
+            csh = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox12.Image = csh
         End If
@@ -580,7 +585,7 @@ Partial Public Class Form1
         If ofd.ShowDialog() = DialogResult.OK Then
             sgazou = System.IO.Path.GetDirectoryName(ofd.FileName) + "\"
             fs = New System.IO.FileStream(ofd.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            csh = Image.FromStream(fs)
+            csh = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox13.Image = csh
         End If
@@ -595,7 +600,7 @@ Partial Public Class Form1
         If ofd.ShowDialog() = DialogResult.OK Then
             sgazou = System.IO.Path.GetDirectoryName(ofd.FileName) + "\"
             fs = New System.IO.FileStream(ofd.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            csh = Image.FromStream(fs)
+            csh = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox14.Image = csh
         End If
@@ -610,7 +615,7 @@ Partial Public Class Form1
         If ofd.ShowDialog() = DialogResult.OK Then
             sgazou = System.IO.Path.GetDirectoryName(ofd.FileName) + "\"
             fs = New System.IO.FileStream(ofd.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            csh = Image.FromStream(fs)
+            csh = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox15.Image = csh
         End If

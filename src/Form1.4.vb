@@ -76,7 +76,7 @@ Partial Public Class Form1
                 ofd.FileName, _
                 IO.FileMode.Open, _
                 IO.FileAccess.Read)
-            Dim img As Image = Image.FromStream(fs)
+            Dim img As Image = New Bitmap(Image.FromStream(fs))
             fs.Close()
             PictureBox19.Image = img
 
@@ -394,7 +394,8 @@ Partial Public Class Form1
         End If
 
         Dim i As Integer, j As Integer
-        Dim bmp5 As Bitmap
+        ' Stays the cleared canvas when every line is empty.
+        Dim bmp5 As Bitmap = bmp1
         Dim bmp3 As Bitmap
         Dim bmp7 As Bitmap
         Dim bmp3P As BitmapPlus
@@ -744,7 +745,7 @@ Partial Public Class Form1
         Dim sw4 As StreamWriter
         sw4 = New StreamWriter(Application.StartupPath & "\" & "andmore.dat", False, enc)
         '内容を１行書き込む
-        sw4.WriteLine(TextBox8.Text) : HScrollBar1.Value = CInt(TextBox8.Text)
+        sw4.WriteLine(TextBox8.Text) : HScrollBar1.Value = Val(TextBox8.Text)
         sw4.WriteLine(Button25.Text)
 
         sw4.WriteLine(ColorTranslator.ToHtml(PictureBox26.BackColor))

@@ -34,6 +34,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
         '詳細設定保存
+        ' A selection of mixed fonts has no SelectionFont; the font at its start is saved.
+        If RichTextBox1.SelectionFont Is Nothing Then RichTextBox1.SelectionLength = 0
         File.Delete(Application.StartupPath & "\fontset.dat")
         Dim enc As Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
         Dim sw As StreamWriter = New StreamWriter(Application.StartupPath & "\fontset.dat", True, enc)
@@ -75,7 +77,8 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Shrinking counterpart of Timer1_Tick, enabled while Button17 is held. Each tick takes 1
-    ''' point from every character, and Font needs the result to stay above zero.
+    ''' point from every character, and Font needs the result to stay above zero, so a character
+    ''' at 1 point stays there.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         If RichTextBox1.SelectionLength = 0 Then
@@ -86,7 +89,7 @@ Partial Public Class Form1
         Dim ai As Integer
         For ai = sst To sst + ssl - 1
             RichTextBox1.Select(ai, 1)
-            RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size - 1, RichTextBox1.SelectionFont.Style)
+            If RichTextBox1.SelectionFont.Size > 1 Then RichTextBox1.SelectionFont = New Font(RichTextBox1.SelectionFont.FontFamily, RichTextBox1.SelectionFont.Size - 1, RichTextBox1.SelectionFont.Style)
         Next
         TextBox6.Text = RichTextBox1.SelectionFont.Size
         RichTextBox1.Select(sst, ssl)
@@ -153,7 +156,8 @@ Partial Public Class Form1
 
         Dim deg As Single
         If TextBox8.Text <> "" Then
-            deg = Single.Parse(TextBox8.Text)
+            ' Text that is no number counts as 0, as an empty box does.
+            Single.TryParse(TextBox8.Text, deg)
         Else
             deg = 0
         End If
@@ -529,8 +533,8 @@ Partial Public Class Form1
 
             ' The pattern is drawn at the size of the outline's bounding box, so each outline
             ' pixel reads the pattern pixel at the same offset with no scaling.
-            PictureBox20.Width = SurroundRight - SurroundLeft
-            PictureBox20.Height = SurroundBottom - SurroundTop
+            PictureBox20.Width = SurroundRight - SurroundLeft + 1
+            PictureBox20.Height = SurroundBottom - SurroundTop + 1
 
             'ここから一旦PictureBox20作成
 
@@ -617,8 +621,8 @@ Partial Public Class Form1
 
             'ボーダーに置き換え
 
-            For y = SurroundTop To SurroundBottom - 1
-                For x = SurroundLeft To SurroundRight - 1
+            For y = SurroundTop To SurroundBottom
+                For x = SurroundLeft To SurroundRight
                     c = EdgeSurround.GetPixel(x, y)
                     If c.A <> 0 And c.R = PictureBox17.BackColor.R And c.G = PictureBox17.BackColor.G And c.B = PictureBox17.BackColor.B Then
                         c2 = BackGuide.GetPixel(x - SurroundLeft, y - SurroundTop)
@@ -722,7 +726,7 @@ Partial Public Class Form1
             '開いているディレクトリのパスを返します
             ugazou = System.IO.Path.GetDirectoryName(ofd.FileName) & "\"
             Dim stream As New FileStream(ofd.FileName, FileMode.Open, FileAccess.Read)
-            Dim Bmp As Image = Image.FromStream(stream)
+            Dim Bmp As Image = New Bitmap(Image.FromStream(stream))
             stream.Close()
             PictureBox33.Image = Bmp
             DrawSoushoku()

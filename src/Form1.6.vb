@@ -2,9 +2,10 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub LRsave()
-        ' Each half gets Int(gazo_x / 2) columns, so a gazo_x of 1920 gives 960.
+        ' The left half gets Int(gazo_x / 2) columns and the right half the rest, so a gazo_x of
+        ' 1920 gives 960 and 960, and 1921 gives 960 and 961.
         PictureBox31.Width = Int(gazo_x / 2)
-        PictureBox32.Width = Int(gazo_x / 2)
+        PictureBox32.Width = gazo_x - Int(gazo_x / 2)
         PictureBox31.Height = gazo_y
         PictureBox32.Height = gazo_y
 
@@ -216,10 +217,13 @@ Partial Public Class Form1
                         0, 0, PictureBox35.Width, PictureBox35.Height, _
                         GraphicsUnit.Pixel, ia)
 
+        Dim unfaded As Image = PictureBox35.Image
         PictureBox35.Image = bmp0
+        unfaded.Dispose()
 
         DrawSoushoku()
         g.Dispose()
+        ia.Dispose()
     End Sub
     Private Sub tbasetoumei()
 

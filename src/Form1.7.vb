@@ -633,7 +633,7 @@ Partial Public Class Form1
         Dim opost As Integer = 0
         ' Guarantees the text ends with an empty line, so the block scan below always meets a
         ' zero-length line before running past Lines.
-        If RichTextBox1.Lines(RichTextBox1.Lines.Length - 1) <> "" Then RichTextBox1.AppendText(vbLf)
+        If RichTextBox1.Text = "" OrElse RichTextBox1.Lines(RichTextBox1.Lines.Length - 1) <> "" Then RichTextBox1.AppendText(vbLf)
         RichTextBox1.SelectionStart = pos
         RichTextBox1.SelectionLength = 0
         ' With wrapping off, GetLineFromCharIndex counts the same logical lines as Lines, so the
@@ -725,9 +725,13 @@ Partial Public Class Form1
 
         'ダイアログを表示する
         If SaveFile1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' TextBox19's text is prefixed to the chosen name, so "cap" and a.ikr give capa.ikr.
-            ' The overwrite prompt saw only the unprefixed name.
-            SaveFile1.FileName = System.IO.Path.GetDirectoryName(SaveFile1.FileName) & "\" & TextBox19.Text & System.IO.Path.GetFileName(SaveFile1.FileName)
+            ' TextBox19's text is prefixed to the chosen name, so "cap" and a.ikr give capa.ikr; a
+            ' name that already starts with it keeps it once. The dialog's overwrite prompt saw
+            ' only the unprefixed name, so an existing prefixed file is asked about here.
+            If Not System.IO.Path.GetFileName(SaveFile1.FileName).StartsWith(TextBox19.Text) Then
+                SaveFile1.FileName = System.IO.Path.GetDirectoryName(SaveFile1.FileName) & "\" & TextBox19.Text & System.IO.Path.GetFileName(SaveFile1.FileName)
+                If File.Exists(SaveFile1.FileName) AndAlso MessageBox.Show(SaveFile1.FileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
+            End If
             RichTextBox1.SaveFile(SaveFile1.FileName, RichTextBoxStreamType.RichText)
             hdir = System.IO.Path.GetDirectoryName(SaveFile1.FileName) & "\"
         End If

@@ -29,9 +29,12 @@ Partial Public Class Form1
             SFDIalog.InitialDirectory = hdir
             If SFDIalog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ' TextBox19's text is put in front of the chosen file name. Prefix "A" and "x.ikr"
-                ' give "A" followed by "x.ikr" in the same folder.
-                SFDIalog.FileName = System.IO.Path.GetDirectoryName(SFDIalog.FileName) _
-                     & "\" + TextBox19.Text + System.IO.Path.GetFileName(SFDIalog.FileName)
+                ' give "A" followed by "x.ikr" in the same folder, and "Ax.ikr" stays as it is.
+                If Not System.IO.Path.GetFileName(SFDIalog.FileName).StartsWith(TextBox19.Text) Then
+                    SFDIalog.FileName = System.IO.Path.GetDirectoryName(SFDIalog.FileName) _
+                         & "\" + TextBox19.Text + System.IO.Path.GetFileName(SFDIalog.FileName)
+                    If System.IO.File.Exists(SFDIalog.FileName) AndAlso MessageBox.Show(SFDIalog.FileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
+                End If
                 RichTextBox1.SaveFile(SFDIalog.FileName, RichTextBoxStreamType.RichText)
                 ' hdir remembers the folder so the next dialog opens there.
                 hdir = System.IO.Path.GetDirectoryName(SFDIalog.FileName) _
@@ -52,10 +55,11 @@ Partial Public Class Form1
                 hh = 0
                 scm = 0
                 ' Blank lines before a block are skipped, so each block starts at its first line
-                ' of text.
-                While RichTextBox1.Lines(RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart)).Length = 0
+                ' of text. Blank lines at the end of the text hold no block.
+                While RichTextBox1.Lines(RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart)).Length = 0 And RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart) < RichTextBox1.Lines.Length - 1
                     RichTextBox1.SelectionStart = RichTextBox1.SelectionStart + 1
                 End While
+                If RichTextBox1.Lines(RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart)).Length = 0 Then Exit Do
                 Do
                     ' Each line adds its length plus one for its line break; lines "ab" and "cde"
                     ' followed by a blank line give scm = 3 + 4 = 7.
@@ -231,10 +235,14 @@ Partial Public Class Form1
     Private Sub TextBox22_TextChanged(sender As Object, e As EventArgs) Handles TextBox22.TextChanged
         Dim brrr As Integer
         brrr = Val(TextBox22.Text)
-        ' A typed value above the scroll bar's Maximum is replaced by Maximum, both here and in
-        ' the box.
+        ' A typed value above the scroll bar's Maximum is replaced by Maximum, and one below its
+        ' Minimum by Minimum, both here and in the box.
         If brrr > HScrollBar3.Maximum Then
             brrr = HScrollBar3.Maximum
+            TextBox22.Text = brrr
+        End If
+        If brrr < HScrollBar3.Minimum Then
+            brrr = HScrollBar3.Minimum
             TextBox22.Text = brrr
         End If
         ' Setting Value raises ValueChanged only when the value changes, which stops the text box
@@ -247,6 +255,10 @@ Partial Public Class Form1
         brrr = Val(TextBox23.Text)
         If brrr > HScrollBar4.Maximum Then
             brrr = HScrollBar4.Maximum
+            TextBox23.Text = brrr
+        End If
+        If brrr < HScrollBar4.Minimum Then
+            brrr = HScrollBar4.Minimum
             TextBox23.Text = brrr
         End If
         HScrollBar4.Value = brrr

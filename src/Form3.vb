@@ -178,6 +178,8 @@ Public Class Form3
         ffmpeg.StartInfo.RedirectStandardError = True
         ffmpeg.StartInfo.CreateNoWindow = True
         ffmpeg.Start()
+        ' Stderr is read from the start, so ffmpeg cannot stall on a full pipe while frames are written.
+        Dim ffmpegErrorRead = ffmpeg.StandardError.ReadToEndAsync()
 
         Dim ffmpegInput As Stream = ffmpeg.StandardInput.BaseStream
         Try
@@ -219,8 +221,7 @@ Public Class Form3
 
             ' ffmpeg の終了を待つ
             Dim ffmpegOutput As StreamReader = ffmpeg.StandardError
-            ' Stderr is drained before waiting so ffmpeg cannot stall on a full pipe.
-            Dim ffmpegError As String = ffmpegOutput.ReadToEnd()
+            Dim ffmpegError As String = ffmpegErrorRead.Result
             ffmpeg.WaitForExit()
             If ffmpeg.ExitCode <> 0 Then
                 MessageBox.Show("動画作成失敗")
@@ -264,6 +265,8 @@ Public Class Form3
         ' Export starts from the empty state whatever the preview reached. It uses the bounds from
         ' the last preview, or from Form1 if none ran.
         cnt = 0
+        ' As in the preview, an empty or zero frame count is taken as 1.
+        If Val(TextBox1.Text) = 0 Then TextBox1.Text = 1
         douga()
     End Sub
 End Class

@@ -69,6 +69,11 @@ Public Class AnimationTests
                 Assert.StartsWith("yuva", fields(3))
                 Assert.Equal("6", fields(4))
             End Using
+            ' An empty frame count exports as 1, as the preview takes it.
+            form3.TextBox1.Text = ""
+            Dialogs.AnswerMessage("OK")
+            form3.Button3.PerformClick()
+            Assert.Equal("1", form3.TextBox1.Text)
             form3.Close()
         Finally
             TestForm.Close(f)

@@ -70,6 +70,15 @@ Public Class BatchTests
             f.Button47.PerformClick()
             Assert.Equal(written.TrimEnd(), f.RichTextBox1.Text.TrimEnd())
 
+            f.RichTextBox1.Text = ""
+            f.Button45.PerformClick()
+            Assert.Equal("そこは空行やないかい！", f.Label17.Text)
+            ' Blank lines after the last block hold no caption.
+            f.RichTextBox1.Text = "One" & vbLf & vbLf & vbLf
+            Dialogs.AnswerFile(Path.Combine(Dialogs.NewFolder(), "end.ikr"))
+            f.Button44.PerformClick()
+            Assert.Equal("一括テロップ化により" & vbCrLf & "1個のテロップをつくりました", f.Label17.Text)
+
             Dialogs.AnswerMessage("No")
             f.Button48.PerformClick()
             Assert.True(f.Button43.Visible)

@@ -75,6 +75,9 @@ Public Class DrawTests
             f.RichTextBox1.Text = ""
             f.Button20.PerformClick()
             Assert.Equal("テキスト入ってないやないかい！", f.Label17.Text)
+            ' Only line breaks: nothing to draw, and an empty canvas.
+            Draw(f, vbLf & vbLf)
+            Assert.Equal(-1, Extent(f.PictureBox1.Image).Top)
         Finally
             TestForm.Close(f)
         End Try

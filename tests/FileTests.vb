@@ -1,5 +1,5 @@
 Public Class FileTests
-    Private Shared Function Same(a As Image, b As Image) As Boolean
+    Friend Shared Function Same(a As Image, b As Image) As Boolean
         Dim x As Bitmap = CType(a, Bitmap), y As Bitmap = CType(b, Bitmap)
         If x.Size <> y.Size Then Return False
         For j = 0 To x.Height - 1 Step 7
@@ -33,6 +33,19 @@ Public Class FileTests
             Assert.True(Same(saved, decorated))
             Assert.True(File.Exists(png & "r"))
             Assert.Equal(png, f.Label60.Tag)
+
+            ' Saved again under the offered name, which holds the prefix: it keeps it once.
+            File.Delete(png)
+            Dialogs.AnswerFile("p_a.png")
+            f.Button9.PerformClick()
+            Assert.True(File.Exists(png))
+            Assert.False(File.Exists(Path.Combine(dir, "p_p_a.png")))
+            ' a.png becomes the existing p_a.png, which is asked about; No writes nothing.
+            File.Delete(png & "r")
+            Dialogs.AnswerFile(Path.Combine(dir, "a.png"))
+            Dialogs.AnswerMessage("No")
+            f.Button9.PerformClick()
+            Assert.False(File.Exists(png & "r"))
         Finally
             TestForm.Close(f)
         End Try
@@ -162,16 +175,23 @@ Public Class FileTests
         Dim f = TestForm.Open()
         Try
             DrawTests.SetRows(f, 0, Color.FromArgb(0, 0, 255), 4)
-            Dialogs.AnswerFile(WritePng(New Size(300, 200), Color.Transparent, New Rectangle(100, 50, 100, 100)))
+            Dialogs.AnswerFile(WritePng(New Size(301, 200), Color.Transparent, New Rectangle(100, 50, 100, 100)))
             f.Button10.PerformClick()
             Assert.Equal("100%", f.Label16.Text)
-            Assert.Equal(New Size(300, 200), f.PictureBox1.Image.Size)
+            Assert.Equal(New Size(301, 200), f.PictureBox1.Image.Size)
             f.Button6.PerformClick()
             Dim result As Bitmap = CType(f.PictureBox2.Image, Bitmap)
-            Assert.Equal(New Size(300, 200), result.Size)
+            Assert.Equal(New Size(301, 200), result.Size)
             Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), result.GetPixel(97, 100).ToArgb())
             Assert.Equal(Color.Red.ToArgb(), result.GetPixel(150, 100).ToArgb())
             Assert.Equal(0, result.GetPixel(20, 100).A)
+            ' Halves of an odd width: the right one takes the extra column.
+            Dim dir = Dialogs.NewFolder()
+            f.TextBox19.Text = ""
+            f.ComboBox26.SelectedIndex = 2
+            Dialogs.AnswerFile(Path.Combine(dir, "o.png"))
+            f.Button9.PerformClick()
+            Assert.Equal({150, 151}, {Load(Path.Combine(dir, "o_1.png")).Width, Load(Path.Combine(dir, "o_2.png")).Width})
         Finally
             TestForm.Close(f)
         End Try

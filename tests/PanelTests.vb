@@ -69,9 +69,14 @@ Public Class PanelTests
 
             f.Button14.PerformClick()
             Assert.Equal(White.ToArgb(), CType(f.PictureBox5.Image, Bitmap).GetPixel(box.Left, box.Top).ToArgb())
+            ' An angle that is no number draws the gradient at 0 degrees.
+            f.TextBox8.Text = "a"
+            f.Button25.PerformClick()
 
             f.ComboBox23.SelectedIndex = 0
             f.ComboBox24.SelectedIndex = 1
+            f.PictureBox27.BackColor = Color.FromArgb(0, 255, 0)
+            f.PictureBox29.BackColor = Color.FromArgb(0, 255, 0)
             f.Button28.PerformClick()
             Dim patterned As Bitmap = CType(f.PictureBox5.Image, Bitmap)
             OnlyPickedColourChanged(plain, patterned)
@@ -85,7 +90,15 @@ Public Class PanelTests
                 Next
             Next
             Assert.False(changed.IsEmpty)
+            ' The pattern reaches the outline's last column and row.
+            Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), patterned.GetPixel(box.Right, box.Bottom).ToArgb())
+            ' A colour that is not in the caption changes nothing.
+            f.PictureBox17.BackColor = Color.FromArgb(1, 2, 3)
+            f.Button28.PerformClick()
+            Assert.True(FileTests.Same(patterned, f.PictureBox5.Image))
+            f.PictureBox17.BackColor = White
 
+            f.Button14.PerformClick()
             Using picture As New Bitmap(4, 4)
                 Using g = Graphics.FromImage(picture)
                     g.Clear(Color.FromArgb(0, 0, 255))
@@ -199,6 +212,9 @@ Public Class PanelTests
             Using saved As New Bitmap(Path.Combine(dir, "w.png"))
                 Assert.Equal(Row(folded, bottom), Row(saved, bottom))
             End Using
+            ' A number below the slider's range is taken as its minimum.
+            f.TextBox22.Text = "-5"
+            Assert.Equal("0", f.TextBox22.Text)
         Finally
             TestForm.Close(f)
         End Try

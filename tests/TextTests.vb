@@ -26,6 +26,12 @@ Public Class TextTests
             f.Button17.PerformClick()
             Assert.Equal({23.0F, 33.0F, 33.0F}, Sizes(f.RichTextBox1))
             Assert.Equal("33", f.TextBox6.Text)
+            ' Shrinking stops at 1 point.
+            f.RichTextBox1.SelectAll()
+            f.RichTextBox1.SelectionFont = New Font(f.RichTextBox1.Font.FontFamily, 2)
+            f.Button17.PerformClick()
+            f.Button17.PerformClick()
+            Assert.Equal({1.0F, 1.0F, 1.0F}, Sizes(f.RichTextBox1))
         Finally
             TestForm.Close(f)
         End Try
