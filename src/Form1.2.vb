@@ -617,7 +617,7 @@ Partial Public Class Form1
         Dim saishoY As Integer
         Dim saigoX As Integer
         Dim saigoY As Integer
-        saishoY = 0
+        saishoY = -1
         saishoX = PictureBox4.Width - 1
         Dim px As Color
 
@@ -628,7 +628,7 @@ Partial Public Class Form1
                 '透過色以外が見つかった座標をセットする
                 px = bmpPlus.GetPixel(x, y)
                 If px.A <> 0 Then
-                    If saishoY = 0 Then
+                    If saishoY = -1 Then
                         saishoY = y
                     End If
                     saigoY = y
@@ -641,6 +641,7 @@ Partial Public Class Form1
                 End If
             Next
         Next
+        If saishoY = -1 Then saishoY = 0
         'saishoX X座標
         'saishoY Y座標
         bmpPlus.EndAccess()

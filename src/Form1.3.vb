@@ -46,7 +46,7 @@ Partial Public Class Form1
             ' pass paints only outside it.
             For x As Integer = 1 To PictureBox3.Width - 2
                 For y As Integer = 1 To PictureBox3.Height - 2
-                    cl1 = pic1p.GetPixel(xpos, ypos)
+                    cl1 = pic1p.GetPixel(x, y)
                     cl55 = pic55p.GetPixel(x, y)
                     If cl1 <> cl55 Then pic1p.SetPixel(x, y, cl55)
 
@@ -250,8 +250,8 @@ Partial Public Class Form1
                     ' This maps the box onto the gradient image. For example, with a box 200 wide
                     ' and PictureBox16 100 wide, a pixel 50 in from the left samples column 25.
                     ' The pixel at fright maps exactly to Width, hence the clamp below.
-                    xcount = CInt(Int(PictureBox16.Width / (fright - fleft) * (xpos - fleft)))
-                    ycount = CInt(Int(PictureBox16.Height / (fbtm - ftop) * (ypos - ftop)))
+                    xcount = CInt(Int(PictureBox16.Width / Math.Max(1, fright - fleft) * (xpos - fleft)))
+                    ycount = CInt(Int(PictureBox16.Height / Math.Max(1, fbtm - ftop) * (ypos - ftop)))
                     If xcount > PictureBox16.Width - 1 Then xcount = PictureBox16.Width - 1
                     If ycount > PictureBox16.Height - 1 Then ycount = PictureBox16.Height - 1
                     If xcount < 0 Then xcount = 1

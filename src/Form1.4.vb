@@ -145,8 +145,8 @@ Partial Public Class Form1
                 If col1.A <> 0 And col1.R = PictureBox17.BackColor.R And col1.G = PictureBox17.BackColor.G And col1.B = PictureBox17.BackColor.B Then
                     ' Stretch mode scales the texture over the box. For a texture 200 wide and a
                     ' box 100 wide, offset 50 reads texture x 100.
-                    xx = CInt(Int(PictureBox20.Width / (youkokax2 - youkokax1) * (i - youkokax1)))
-                    yy = CInt(Int(PictureBox20.Height / (youkokay2 - youkokay1) * (j - youkokay1)))
+                    xx = CInt(Int(PictureBox20.Width / Math.Max(1, youkokax2 - youkokax1) * (i - youkokax1)))
+                    yy = CInt(Int(PictureBox20.Height / Math.Max(1, youkokay2 - youkokay1) * (j - youkokay1)))
                     If xx > PictureBox20.Width - 1 Then xx = PictureBox20.Width - 1
                     If yy > PictureBox20.Height - 1 Then yy = PictureBox20.Height - 1
                     If xx < 0 Then xx = 1
@@ -545,7 +545,8 @@ Partial Public Class Form1
         bmp3P = New BitmapPlus(bmp3)
         bmp3P.BeginAccess()
 
-        saishoY = 0
+        ' -1 until a row is found: the first line is composited from row 0 on.
+        saishoY = -1
 
         ' After composing, the whole image is scanned for rows with any opaque pixel. That
         ' vertical extent sets the placement below and the scrollbar ranges.
@@ -553,11 +554,12 @@ Partial Public Class Form1
             For i = 0 To PictureBox21.Width - 1
                 col2 = bmp3P.GetPixel(i, j)
                 If col2.A <> 0 Then
-                    If saishoY = 0 Then saishoY = j
+                    If saishoY = -1 Then saishoY = j
                     saigoY = j
                 End If
             Next i
         Next j
+        If saishoY = -1 Then saishoY = 0
         bmp3P.EndAccess()
 
         saishoXhozon = saishoX

@@ -293,8 +293,8 @@ Partial Public Class Form1
                         ' onto the gradient image. VB's / divides in floating point and Int
                         ' floors, so with a box 100 wide, a gradient 200 wide and x 50 past the
                         ' left edge, scale_x = Int(200 / 100 * 50) = 100.
-                        scale_x = Int(PictureBox20.Width / (SurroundRight - SurroundLeft) * (x - SurroundLeft))
-                        scale_y = Int(PictureBox20.Height / (SurroundBottom - SurroundTop) * (y - SurroundTop))
+                        scale_x = Int(PictureBox20.Width / Math.Max(1, SurroundRight - SurroundLeft) * (x - SurroundLeft))
+                        scale_y = Int(PictureBox20.Height / Math.Max(1, SurroundBottom - SurroundTop) * (y - SurroundTop))
                         ' A pixel on the right or bottom edge of the box maps to exactly Width or
                         ' Height, one past the last column or row, so it is pulled back to the
                         ' last valid index.

@@ -479,6 +479,7 @@ Partial Public Class Form1
                     ' on top; the result replaces PictureBox4.Image before it is saved.
                     myGC.DrawImage(myBM1, 0, 0, myBM1.Width, myBM1.Height)
                     myGC.DrawImage(myBM2, 0, 0, myBM2.Width, myBM2.Height)
+                    myGC.Dispose()
                     PictureBox4.Image = mybb
 
                     Dim bimg As Image

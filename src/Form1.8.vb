@@ -405,6 +405,7 @@ Partial Public Class Form1
         PictureBox5.Image = bmp1
         gr.Dispose()
         grr.Dispose()
+        bmp.Dispose()
 
         PictureBox5.Refresh()
         TextBox22.Refresh()

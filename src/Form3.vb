@@ -44,13 +44,13 @@ Public Class Form3
         Dim myX = 0
         bm.BeginAccess()
 
-        bs = 0
+        bs = -1
         w = PictureBox2.Width - 1
         For wy = 0 To PictureBox2.Height - 1
             For wx = 0 To PictureBox2.Width - 1
                 myColor = bm.GetPixel(wx, wy)
                 If myColor.A <> 0 Then
-                    If bs = 0 Then bs = wy
+                    If bs = -1 Then bs = wy
                     By = wy
                     'もし現在のXが最小値より小さければ
                     If w > wx Then w = wx
@@ -61,6 +61,8 @@ Public Class Form3
         Next
 
         bm.EndAccess()
+        sBmp.Dispose()
+        If bs = -1 Then bs = 0
 
         fX = w
         eX = myX
@@ -230,6 +232,7 @@ Public Class Form3
             End If
         Finally
             ffmpegInput.Dispose()
+            ffmpeg.Dispose()
         End Try
     End Sub
 
@@ -247,7 +250,7 @@ Public Class Form3
                 End If
 
             Case 1
-                If Val(TextBox1.Text) > 0 And Val(TextBox1.Text) < eX - fX Then
+                If Val(TextBox1.Text) > 0 And Val(TextBox1.Text) < 1920 Then
                     Label1.Text = 1920 & " (" & Int(1920 / Val(TextBox1.Text)) & ")"
                 Else
                     Label1.Text = 1920 & " (" & 1920 & ")"

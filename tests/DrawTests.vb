@@ -49,8 +49,8 @@ Public Class DrawTests
             Draw(f, "Hello World")
 
             Dim top = Extent(f.PictureBox1.Image)
-            ' Top: TextBox7 plus the five widths (the + 1 of nandeyen meets the first ink row, 1).
-            Assert.Equal(10 + 5, top.Top)
+            ' Top: TextBox7 plus the five widths plus 1.
+            Assert.Equal(10 + 5 + 1, top.Top)
             Dim b As Bitmap = CType(f.PictureBox1.Image, Bitmap)
             For y = top.Top To top.Bottom
                 For x = 0 To b.Width - 1
@@ -66,7 +66,7 @@ Public Class DrawTests
             f.ComboBox25.SelectedIndex = 1
             Draw(f, "Hello World")
             Dim centre = Extent(f.PictureBox1.Image)
-            Assert.Equal(CInt((1080 - (top.Bottom - top.Top - 1)) / 2 + 10), centre.Top)
+            Assert.Equal(CInt((1080 - (top.Bottom - top.Top)) / 2 + 10), centre.Top)
 
             f.ComboBox25.SelectedIndex = 2
             Draw(f, "Hello World")
