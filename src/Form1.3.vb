@@ -353,14 +353,9 @@ Partial Public Class Form1
         sfd.CheckPathExists = True
         sfd.InitialDirectory = hdir
         If sfd.ShowDialog() = DialogResult.OK Then
-            ' TextBox19's text is put in front of the chosen file name inside the chosen folder.
-            ' For example, out\a.png with a prefix of x_ becomes out\x_a.png, and out\x_a.png stays
-            ' as it is. Path.Combine joins them with the system's separator, which Image.Save
-            ' needs under Mono. The dialog asked about overwriting the unprefixed name only, so an
-            ' existing prefixed file is asked about here.
-            Dim prefixed As Boolean = Not System.IO.Path.GetFileName(sfd.FileName).StartsWith(TextBox19.Text)
-            sfd.FileName = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), If(prefixed, TextBox19.Text, "") + System.IO.Path.GetFileName(sfd.FileName))
-            If prefixed AndAlso File.Exists(sfd.FileName) AndAlso MessageBox.Show(sfd.FileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
+            Dim chosen As String = WithPrefix(sfd.FileName)
+            If chosen Is Nothing Then Exit Sub
+            sfd.FileName = chosen
             Button9.Enabled = False
 
             Button9.Text = "画像作成中"
@@ -416,6 +411,20 @@ Partial Public Class Form1
         End If
         oneL = 0
     End Sub
+
+    ''' <summary>
+    ''' The name chosen in a save dialog with TextBox19's text put in front of it inside the chosen
+    ''' folder: out\a.png with a prefix of x_ becomes out\x_a.png, and out\x_a.png stays as it is.
+    ''' The dialog asked about overwriting the unprefixed name only, so an existing prefixed file is
+    ''' asked about here; Nothing when the user declines.
+    ''' </summary>
+    Private Function WithPrefix(fileName As String) As String
+        Dim prefixed As Boolean = Not Path.GetFileName(fileName).StartsWith(TextBox19.Text)
+        ' Path.Combine joins them with the system's separator, which Image.Save needs under Mono.
+        fileName = Path.Combine(Path.GetDirectoryName(fileName), If(prefixed, TextBox19.Text, "") + Path.GetFileName(fileName))
+        If prefixed AndAlso File.Exists(fileName) AndAlso MessageBox.Show(fileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Return Nothing
+        Return fileName
+    End Function
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Dim ofd As New OpenFileDialog

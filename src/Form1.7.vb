@@ -726,13 +726,10 @@ Partial Public Class Form1
 
         'ダイアログを表示する
         If SaveFile1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' TextBox19's text is prefixed to the chosen name, so "cap" and a.ikr give capa.ikr; a
-            ' name that already starts with it keeps it once. The dialog's overwrite prompt saw
-            ' only the unprefixed name, so an existing prefixed file is asked about here.
-            If Not System.IO.Path.GetFileName(SaveFile1.FileName).StartsWith(TextBox19.Text) Then
-                SaveFile1.FileName = System.IO.Path.GetDirectoryName(SaveFile1.FileName) & "\" & TextBox19.Text & System.IO.Path.GetFileName(SaveFile1.FileName)
-                If File.Exists(SaveFile1.FileName) AndAlso MessageBox.Show(SaveFile1.FileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
-            End If
+            ' TextBox19's text is prefixed to the chosen name, so "cap" and a.ikr give capa.ikr.
+            Dim chosen As String = WithPrefix(SaveFile1.FileName)
+            If chosen Is Nothing Then Exit Sub
+            SaveFile1.FileName = chosen
             RichTextBox1.SaveFile(SaveFile1.FileName, RichTextBoxStreamType.RichText)
             hdir = System.IO.Path.GetDirectoryName(SaveFile1.FileName) & "\"
         End If

@@ -29,12 +29,10 @@ Partial Public Class Form1
             SFDIalog.InitialDirectory = hdir
             If SFDIalog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ' TextBox19's text is put in front of the chosen file name. Prefix "A" and "x.ikr"
-                ' give "A" followed by "x.ikr" in the same folder, and "Ax.ikr" stays as it is.
-                If Not System.IO.Path.GetFileName(SFDIalog.FileName).StartsWith(TextBox19.Text) Then
-                    SFDIalog.FileName = System.IO.Path.GetDirectoryName(SFDIalog.FileName) _
-                         & "\" + TextBox19.Text + System.IO.Path.GetFileName(SFDIalog.FileName)
-                    If System.IO.File.Exists(SFDIalog.FileName) AndAlso MessageBox.Show(SFDIalog.FileName + Chr(13) + "は既にあります。上書きしますか？", "上書き確認", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
-                End If
+                ' give "A" followed by "x.ikr" in the same folder.
+                Dim chosen As String = WithPrefix(SFDIalog.FileName)
+                If chosen Is Nothing Then Exit Sub
+                SFDIalog.FileName = chosen
                 RichTextBox1.SaveFile(SFDIalog.FileName, RichTextBoxStreamType.RichText)
                 ' hdir remembers the folder so the next dialog opens there.
                 hdir = System.IO.Path.GetDirectoryName(SFDIalog.FileName) _

@@ -222,7 +222,6 @@ Public Class Form3
             ffmpegInput.Close()
 
             ' ffmpeg の終了を待つ
-            Dim ffmpegOutput As StreamReader = ffmpeg.StandardError
             Dim ffmpegError As String = ffmpegErrorRead.Result
             ffmpeg.WaitForExit()
             If ffmpeg.ExitCode <> 0 Then
