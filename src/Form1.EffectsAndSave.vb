@@ -259,7 +259,7 @@ Partial Public Class Form1
                     bgc = pic18p.GetPixel(xcount, ycount)
                     ' The gradient supplies RGB only. Every opaque pixel gets alpha gga, whatever
                     ' its own alpha was.
-                    pic1p.SetPixel(xpos, ypos, Color.FromArgb(gga, CInt(bgc.R), CInt(bgc.G), CInt(bgc.B)))
+                    pic1p.SetPixel(xpos, ypos, Color.FromArgb(gga, bgc.R, bgc.G, bgc.B))
                 End If
             Next
         Next

@@ -134,7 +134,7 @@ Partial Public Class Form1
         ' throw.
         ix = CInt(Int((e.X * 100) / kakudai))
         iy = CInt(Int((e.Y * 100) / kakudai))
-        Label47.Text = "座標 " & CStr(ix) & " : " & CStr(iy)
+        Label47.Text = "座標 " & ix & " : " & iy
         If Button32.Text = "クリック待ち" Then
             TextBox10.Text = CStr(ix)
             TextBox11.Text = CStr(iy)
@@ -503,7 +503,7 @@ Partial Public Class Form1
             Loop
             Form2.Close()
             sr.Close()
-            Label17.Text = "一括テロップ化により" & vbCrLf & CStr(cnt) & "個のテロップをつくりました"
+            Label17.Text = "一括テロップ化により" & vbCrLf & cnt & "個のテロップをつくりました"
         End If
     End Sub
 

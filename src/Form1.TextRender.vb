@@ -71,7 +71,7 @@ Partial Public Class Form1
         ofd.InitialDirectory = sgazou
 
         If ofd.ShowDialog() = DialogResult.OK Then
-            sgazou = CStr(System.IO.Path.GetDirectoryName(ofd.FileName)) & "\"
+            sgazou = System.IO.Path.GetDirectoryName(ofd.FileName) & "\"
             Dim fs As New IO.FileStream( _
                 ofd.FileName, _
                 IO.FileMode.Open, _
@@ -213,10 +213,10 @@ Partial Public Class Form1
         If cd.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             If RichTextBox1.SelectedText <> "" Then
-                RichTextBox1.SelectionColor = CType(cd.Color, Color)
+                RichTextBox1.SelectionColor = cd.Color
             Else
-                RichTextBox1.SelectionColor = CType(cd.Color, Color)
-                Button15.BackColor = CType(cd.Color, Color)
+                RichTextBox1.SelectionColor = cd.Color
+                Button15.BackColor = cd.Color
             End If
 
             ' Custom colours are written back only when the dialog ends with OK.
@@ -224,7 +224,7 @@ Partial Public Class Form1
             System.Windows.Forms.Application.StartupPath & "\" & "colordialog.dat", System.IO.FileMode.Create)
 
 
-            cdxml.Serialize(fcd, CObj(cd.CustomColors))
+            cdxml.Serialize(fcd, cd.CustomColors)
             fcd.Close()
 
 
@@ -240,7 +240,7 @@ Partial Public Class Form1
             RichTextBox1.SelectionFont = RichTextBox1.Font
             TextBox6.Text = CStr(RichTextBox1.Font.Size)
 
-            RichTextBox1.SelectionColor = CType(Button15.BackColor, Color)
+            RichTextBox1.SelectionColor = Button15.BackColor
 
         End If
 
@@ -298,7 +298,7 @@ Partial Public Class Form1
             If cd.Color.R = 255 And cd.Color.G = 255 And cd.Color.B = 255 Then
                 RichTextBox1.BackColor = Color.FromArgb(254, 254, 254)
             Else
-                RichTextBox1.BackColor = CType(cd.Color, Color)
+                RichTextBox1.BackColor = cd.Color
             End If
             PictureBox22.BackColor = RichTextBox1.BackColor
 
@@ -306,7 +306,7 @@ Partial Public Class Form1
             System.Windows.Forms.Application.StartupPath & "\" & "colordialog.dat", System.IO.FileMode.Create)
 
 
-            cdxml.Serialize(fcd, CObj(cd.CustomColors))
+            cdxml.Serialize(fcd, cd.CustomColors)
             fcd.Close()
 
 
@@ -407,7 +407,7 @@ Partial Public Class Form1
         '4ページ目RichtextBox3をRichTextBox2に行ごとにコピーし、レイヤーごとに合成
         Dim m0 As Integer = RichTextBox3.Lines.Length - 1
         For k = 0 To m0
-            Label17.Text = CStr(k + 1) & "行目 テキスト描画中"
+            Label17.Text = k + 1 & "行目 テキスト描画中"
             Label17.Refresh()
             '改行ごとに別レイヤーに描画
             '新しいRichTextBox
@@ -453,17 +453,17 @@ Partial Public Class Form1
 
                 ' The second capture is a mask: white text on black. Its brightness is used as
                 ' coverage when the colour layer is composited.
-                Panel4.BackColor = CType(Color.FromArgb(0, 0, 0), Color)
-                RichTextBox2.BackColor = CType(Color.FromArgb(0, 0, 0), Color)
-                RichTextBox2.SelectionColor = CType(Color.FromArgb(255, 255, 255), Color)
+                Panel4.BackColor = Color.FromArgb(0, 0, 0)
+                RichTextBox2.BackColor = Color.FromArgb(0, 0, 0)
+                RichTextBox2.SelectionColor = Color.FromArgb(255, 255, 255)
 
                 ' When oneL is above zero, only the character at oneI (1-based) stays white in the
                 ' mask. The rest of the line turns black and is left out of the image.
                 If oneL > 0 Then
-                    RichTextBox2.SelectionColor = CType(Color.FromArgb(0, 0, 0), Color)
+                    RichTextBox2.SelectionColor = Color.FromArgb(0, 0, 0)
                     RichTextBox2.SelectionStart = oneI - 1
                     RichTextBox2.SelectionLength = 1
-                    RichTextBox2.SelectionColor = CType(Color.FromArgb(255, 255, 255), Color)
+                    RichTextBox2.SelectionColor = Color.FromArgb(255, 255, 255)
                 End If
 
                 PictureBox34.Image = CaptureControl(Me.Panel4)
@@ -504,9 +504,9 @@ Partial Public Class Form1
                             ' colour layer pixel as captured.
                             If col2.R <> 255 Or col2.G <> 255 Or col2.B <> 255 Then
                                 If CheckBox12.Checked = False Then
-                                    col3 = CType(Color.FromArgb(CInt(Int(col2.R / 1.5)), CInt(col3.R), CInt(col3.G), CInt(+col3.B)), Color)
+                                    col3 = Color.FromArgb(CInt(Int(col2.R / 1.5)), col3.R, col3.G, col3.B)
                                 Else
-                                    col3 = CType(Color.FromArgb(0, CInt(col3.R), CInt(col3.G), CInt(+col3.B)), Color)
+                                    col3 = Color.FromArgb(0, col3.R, col3.G, col3.B)
                                 End If
                                 NandemoLu = NandemoLu + 1
                             End If
@@ -582,7 +582,7 @@ Partial Public Class Form1
             Case 0
                 tesuto = tesuto + nandeyen - saishoY
             Case 1
-                tesuto = CInt(Int(1080 - (saigoY - saishoY)) / 2 + tesuto)
+                tesuto = CInt((1080 - (saigoY - saishoY)) / 2 + tesuto)
             Case 2
                 tesuto = 1070 - (saigoY - saishoY) - tesuto - nandeyen - saishoY
         End Select
@@ -617,12 +617,12 @@ Partial Public Class Form1
 
 
         ' Value is lowered first so it never exceeds the new, smaller Maximum.
-        If HScrollBar3.Value > CInt(Int(saigoYhozon - saishoYhozon)) Then HScrollBar3.Value = CInt(Int(saigoYhozon - saishoYhozon))
-        HScrollBar3.Maximum = CInt(Int(saigoYhozon - saishoYhozon))
+        If HScrollBar3.Value > saigoYhozon - saishoYhozon Then HScrollBar3.Value = saigoYhozon - saishoYhozon
+        HScrollBar3.Maximum = saigoYhozon - saishoYhozon
 
 
-        If HScrollBar4.Value > CInt(Int(saigoYhozon - saishoYhozon)) Then HScrollBar4.Value = CInt(Int(saigoYhozon - saishoYhozon))
-        HScrollBar4.Maximum = CInt(Int(saigoYhozon - saishoYhozon))
+        If HScrollBar4.Value > saigoYhozon - saishoYhozon Then HScrollBar4.Value = saigoYhozon - saishoYhozon
+        HScrollBar4.Maximum = saigoYhozon - saishoYhozon
 
         henkei1()
 
