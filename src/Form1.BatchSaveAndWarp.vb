@@ -85,7 +85,6 @@ Partial Public Class Form1
                 Do While ikc = True
                     Application.DoEvents()
                 Loop
-                Dim tcopy As System.Drawing.Image = PictureBox5.Image
                 '既存のファイル名指定部分
                 hdir = System.IO.Path.GetDirectoryName(SFDIalog.FileName) _
                      & "\"
@@ -94,7 +93,7 @@ Partial Public Class Form1
                 ' only the last four digits are kept.
                 savefname = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(SFDIalog.FileName), TextBox19.Text + Strings.Right("0000" + Trim(Str(num)), 4))
                 '画像を指定したフォーマットで保存
-                tcopy.Save(savefname + ".png", System.Drawing.Imaging.ImageFormat.Png)
+                PictureBox5.Image.Save(savefname + ".png", System.Drawing.Imaging.ImageFormat.Png)
                 ' The formatted text is saved beside the PNG under the same base name.
                 RichTextBox3.SaveFile(savefname + ".pngr", RichTextBoxStreamType.RichText)
             Loop While RichTextBox1.GetLineFromCharIndex(RichTextBox1.SelectionStart) < RichTextBox1.Lines.Length - 1

@@ -35,8 +35,6 @@ Partial Public Class Form1
                         ' away straight left, right, up or down. Diagonals are not checked.
                         If (pic1p.GetPixel(xpos - 1, ypos).A <> 0) Or (pic1p.GetPixel(xpos + 1, ypos).A <> 0) Or (pic1p.GetPixel(xpos, ypos - 1).A <> 0) Or (pic1p.GetPixel(xpos, ypos + 1).A <> 0) Or (pic1p.GetPixel(xpos - 2, ypos).A <> 0) Or (pic1p.GetPixel(xpos + 2, ypos).A <> 0) Or (pic1p.GetPixel(xpos, ypos - 2).A <> 0) Or (pic1p.GetPixel(xpos, ypos + 2).A <> 0) Then
                             pic55p.SetPixel(xpos, ypos, Color.FromArgb(blur * blur * blur, iro_R, iro_G, iro_B))
-                        Else
-                            ct += 1
                         End If
                     End If
                 Next
@@ -82,7 +80,6 @@ Partial Public Class Form1
             For ypos = 2 To PictureBox4.Height - 2
                 cl22 = pic22p.GetPixel(xpos, ypos)
                 If cl22.A > 0 Then
-                    Dim cl11 As Color = pic22p.GetPixel(xpos - 2, ypos - 2)
                     ' Any pixel with alpha above 0 becomes fully opaque at 90% brightness. For
                     ' example, R = 200 gives Int(200/10*9) = 180.
                     pic5p.SetPixel(xpos, ypos, Color.FromArgb(255, CInt(Int(cl22.R / 10 * 9)), CInt(Int(cl22.G / 10 * 9)), CInt(Int(cl22.B / 10 * 9))))
@@ -139,8 +136,6 @@ Partial Public Class Form1
                         Else
                             g.FillRectangle(Brushes.White, xpos - ookisa, ypos - ookisa, (ookisa * 2) + 1, (ookisa * 2) + 1)
                         End If
-                    Else
-                        ct += 1
                     End If
                 End If
             Next
@@ -188,10 +183,8 @@ Partial Public Class Form1
         ' loading, PictureBox1, 2, 4, 5 and 18 all hold that one Image object, so the change shows
         ' in each of them that still holds it.
         Dim bmpfc As Bitmap = CType(PictureBox4.Image, Bitmap)
-        Dim bmpbg As System.Drawing.Bitmap
-        bmpbg = New System.Drawing.Bitmap(bmpfc.Width, bmpfc.Height)
         Dim xpos, ypos As Integer
-        Dim btc, bgc As Color
+        Dim btc As Color
         Dim pic1p As New BitmapPlus(bmpfc)
         pic1p.BeginAccess()
         For ypos = 0 To bmpfc.Height - 1
@@ -207,19 +200,16 @@ Partial Public Class Form1
     Private Sub fgcopy(gga As Integer)
         'グラデーション
         Dim bmpfc As Bitmap = CType(PictureBox4.Image, Bitmap)
-        Dim bmpbg, bmpg As Bitmap
+        Dim bmpg As Bitmap
         bmpg = CType(PictureBox16.Image, Bitmap)
-        bmpbg = New System.Drawing.Bitmap(bmpfc.Width, bmpfc.Height)
         Dim xpos, ypos As Integer
         Dim btc, bgc As Color
         Dim xcount, ycount As Integer
         Dim ftop, fbtm, fleft, fright As Integer
         Dim nflg As Boolean
         Dim pic1p As New BitmapPlus(bmpfc)
-        Dim pic55p As New BitmapPlus(bmpbg)
         Dim pic18p As New BitmapPlus(bmpg)
         pic1p.BeginAccess()
-        pic55p.BeginAccess()
         pic18p.BeginAccess()
         nflg = False
         ' TextBox7 must hold an integer row. The bounding box is measured only from that row down,
@@ -264,7 +254,6 @@ Partial Public Class Form1
             Next
         Next
         pic1p.EndAccess()
-        pic55p.EndAccess()
         pic18p.EndAccess()
         PictureBox4.Refresh()
     End Sub
@@ -363,11 +352,9 @@ Partial Public Class Form1
             ' Refresh paints the busy text before the saves block the UI thread.
             Button9.Refresh()
 
-            Dim ctbt As Image
-            ctbt = PictureBox5.Image
             hdir = System.IO.Path.GetDirectoryName(sfd.FileName) + "\"
 
-            ctbt.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Png)
+            PictureBox5.Image.Save(sfd.FileName, System.Drawing.Imaging.ImageFormat.Png)
             ' The RichTextBox is saved beside the image under the same name with "r" appended, for
             ' example x_a.pngr.
             RichTextBox1.SaveFile(sfd.FileName + "r", RichTextBoxStreamType.RichText)

@@ -675,8 +675,7 @@ Partial Public Class Form1
             sw.WriteLine(TextBox9.Text)
             For i = 0 To 4
                 sw.WriteLine(testCombo(i).SelectedIndex)
-                Dim str = ColorTranslator.ToHtml(testButtons(i).BackColor)
-                sw.WriteLine(str)
+                sw.WriteLine(ColorTranslator.ToHtml(testButtons(i).BackColor))
                 sw.WriteLine(testText(i).Text)
             Next i
             sw.Close()

@@ -608,7 +608,6 @@ Partial Public Class Form1
         Button10.Enabled = True
         'リサイズ座標取得
         Dim canvas As Bitmap = PictureBox4.Image
-        Dim canvasBmp As New Bitmap(canvas.Width, canvas.Height)
         Dim bmpPlus As New BitmapPlus(canvas)
         bmpPlus.BeginAccess()
         Dim x As Integer

@@ -128,8 +128,6 @@ Partial Public Class Form1
 
     Private Sub PictureBox5_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox5.MouseMove
         Dim ix, iy As Integer
-        ix = e.X
-        iy = e.Y
         ' kakudai is a percentage: at 200, e.X of 150 maps to 75. A kakudai of zero makes CInt
         ' throw.
         ix = CInt(Int((e.X * 100) / kakudai))
@@ -482,15 +480,12 @@ Partial Public Class Form1
                     myGC.Dispose()
                     PictureBox4.Image = mybb
 
-                    Dim bimg As Image
-                    bimg = PictureBox4.Image
-
                     hdir = System.IO.Path.GetDirectoryName(OpenFile1.FileName) & "\"
                     ' Four-digit zero padding: cnt 7 with prefix "cap" gives cap0007.png and
                     ' cap0007.pngr. Above 9999 only the last four digits remain, so cnt 10001
                     ' reuses "0001". Str puts a leading space before positive numbers, hence Trim.
                     pngname = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(OpenFile1.FileName), TextBox19.Text & Strings.Right("0000" & Trim(Str(cnt)), 4))
-                    bimg.Save(pngname & ".png", System.Drawing.Imaging.ImageFormat.Png)
+                    PictureBox4.Image.Save(pngname & ".png", System.Drawing.Imaging.ImageFormat.Png)
                     ' The rich-text sidecar is the PNG name plus "r", the same rule Button34_Click
                     ' uses to find it again.
                     RichTextBox1.SaveFile(pngname & ".pngr", RichTextBoxStreamType.RichText)

@@ -10,8 +10,8 @@ Partial Public Class Form1
     '画像の座標を取得
     Private Sub PictureBox5_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.Click
 
-        Dim x As Integer = e.X
-        Dim y As Integer = e.Y
+        Dim x As Integer
+        Dim y As Integer
 
         ' kakudai is the display zoom in percent. A click at 300 on a 200 % view maps to image
         ' pixel 150.
@@ -397,16 +397,14 @@ Partial Public Class Form1
         ' Stays the cleared canvas when every line is empty.
         Dim bmp5 As Bitmap = bmp1
         Dim bmp3 As Bitmap
-        Dim bmp7 As Bitmap
         Dim bmp3P As BitmapPlus
         Dim col2 As Color
         Dim col3 As Color
         Dim saishoY, saigoY, saishoX, saigoX As Integer
-        Dim y_pointer, NandemoL, NandemoLu As Integer
+        Dim y_pointer, NandemoL As Integer
 
         '4ページ目RichtextBox3をRichTextBox2に行ごとにコピーし、レイヤーごとに合成
-        Dim m0 As Integer = RichTextBox3.Lines.Length - 1
-        For k = 0 To m0
+        For k = 0 To RichTextBox3.Lines.Length - 1
             Label17.Text = k + 1 & "行目 テキスト描画中"
             Label17.Refresh()
             '改行ごとに別レイヤーに描画
@@ -477,7 +475,6 @@ Partial Public Class Form1
                 Dim bmp2P As New BitmapPlus(bmp2) : bmp2P.BeginAccess()
 
                 bmp3 = CType(PictureBox21.Image, Bitmap)
-                bmp7 = New Bitmap(bmp3.Width, bmp3.Height)
                 bmp3P = New BitmapPlus(bmp3)
 
                 bmp3P.BeginAccess()
@@ -508,7 +505,6 @@ Partial Public Class Form1
                                 Else
                                     col3 = Color.FromArgb(0, col3.R, col3.G, col3.B)
                                 End If
-                                NandemoLu = NandemoLu + 1
                             End If
                             ' Each line is moved up by its own first ink row (saishoY), then
                             ' placed below the earlier lines (NandemoL) plus TextBox16 times the
@@ -541,7 +537,6 @@ Partial Public Class Form1
         PictureBox1.Image = bmp5 : PictureBox21.Image = bmp5
 
         bmp3 = CType(PictureBox21.Image, Bitmap)
-        bmp7 = New Bitmap(bmp3.Width, bmp3.Height)
         bmp3P = New BitmapPlus(bmp3)
         bmp3P.BeginAccess()
 
@@ -711,12 +706,10 @@ Partial Public Class Form1
         '第２引数をtrueにすると、追記書き込み
         sw = New StreamWriter(Application.StartupPath & "\" & "lasttime.dat", False, enc)
         '内容を１行書き込む
-        Dim bc0 As String
         ' There are 3 lines per entry for 5 entries: combo index, HTML colour, then text.
         For i As Integer = 0 To 4
             sw.WriteLine(testCombo(i).SelectedIndex)
-            bc0 = ColorTranslator.ToHtml(testButtons(i).BackColor)
-            sw.WriteLine(bc0)
+            sw.WriteLine(ColorTranslator.ToHtml(testButtons(i).BackColor))
             sw.WriteLine(testText(i).Text)
         Next
         '閉じる

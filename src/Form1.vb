@@ -13,7 +13,6 @@ Partial Public Class Form1
     Dim gazo_x As Integer
     Dim gazo_y As Integer
     Dim kakudai As Integer
-    Dim ct As Integer
     Dim pngname As String
     ''' <summary>
     ''' ZoomFact starts at 0. Dividing a Single by zero does not throw; it yields Infinity or NaN.

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Drawing.Imaging
 
 Public Class Form3
-    Private cnt, fX, eX, fY, eY, csize As Integer
+    Private cnt, fX, eX, fY, eY As Integer
     Private sw As New Stopwatch()
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -38,7 +38,6 @@ Public Class Form3
         'カウント
         Dim w, wx, wy, bs, By As Integer
         Dim myBitmap As Bitmap = PictureBox2.Image
-        Dim sBmp = New Bitmap(myBitmap.Width, myBitmap.Height)
         Dim myColor As Color
         Dim bm As BitmapPlus = New BitmapPlus(myBitmap)
         Dim myX = 0
@@ -61,7 +60,6 @@ Public Class Form3
         Next
 
         bm.EndAccess()
-        sBmp.Dispose()
         If bs = -1 Then bs = 0
 
         fX = w
