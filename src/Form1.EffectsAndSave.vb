@@ -493,27 +493,27 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox6.SelectedIndexChanged
-        ' The 15 testData lists run in parallel, and item n of each belongs to preset n. They form
-        ' five groups of index, HTML colour and text, in that order. Colour items must be strings
-        ' ColorTranslator.FromHtml accepts.
+        ' The 15 presetCombos lists run in parallel, and item n of each belongs to preset n. They
+        ' form five groups of index, HTML colour and text, in that order. Colour items must be
+        ' strings ColorTranslator.FromHtml accepts.
         For i As Integer = 0 To 14
-            testData(i).SelectedIndex = ComboBox6.SelectedIndex
+            presetCombos(i).SelectedIndex = ComboBox6.SelectedIndex
         Next
-        testCombo(0).SelectedIndex = CInt(testData(0).SelectedItem)
-        testButtons(0).BackColor = ColorTranslator.FromHtml(CStr(testData(1).SelectedItem))
-        testText(0).Text = CStr(testData(2).SelectedItem)
-        testCombo(1).SelectedIndex = CInt(testData(3).SelectedItem)
-        testButtons(1).BackColor = ColorTranslator.FromHtml(CStr(testData(4).SelectedItem))
-        testText(1).Text = CStr(testData(5).SelectedItem)
-        testCombo(2).SelectedIndex = CInt(testData(6).SelectedItem)
-        testButtons(2).BackColor = ColorTranslator.FromHtml(CStr(testData(7).SelectedItem))
-        testText(2).Text = CStr(testData(8).SelectedItem)
-        testCombo(3).SelectedIndex = CInt(testData(9).SelectedItem)
-        testButtons(3).BackColor = ColorTranslator.FromHtml(CStr(testData(10).SelectedItem))
-        testText(3).Text = CStr(testData(11).SelectedItem)
-        testCombo(4).SelectedIndex = CInt(testData(12).SelectedItem)
-        testButtons(4).BackColor = ColorTranslator.FromHtml(CStr(testData(13).SelectedItem))
-        testText(4).Text = CStr(testData(14).SelectedItem)
+        rowTypeCombos(0).SelectedIndex = CInt(presetCombos(0).SelectedItem)
+        rowColorButtons(0).BackColor = ColorTranslator.FromHtml(CStr(presetCombos(1).SelectedItem))
+        rowWidthTexts(0).Text = CStr(presetCombos(2).SelectedItem)
+        rowTypeCombos(1).SelectedIndex = CInt(presetCombos(3).SelectedItem)
+        rowColorButtons(1).BackColor = ColorTranslator.FromHtml(CStr(presetCombos(4).SelectedItem))
+        rowWidthTexts(1).Text = CStr(presetCombos(5).SelectedItem)
+        rowTypeCombos(2).SelectedIndex = CInt(presetCombos(6).SelectedItem)
+        rowColorButtons(2).BackColor = ColorTranslator.FromHtml(CStr(presetCombos(7).SelectedItem))
+        rowWidthTexts(2).Text = CStr(presetCombos(8).SelectedItem)
+        rowTypeCombos(3).SelectedIndex = CInt(presetCombos(9).SelectedItem)
+        rowColorButtons(3).BackColor = ColorTranslator.FromHtml(CStr(presetCombos(10).SelectedItem))
+        rowWidthTexts(3).Text = CStr(presetCombos(11).SelectedItem)
+        rowTypeCombos(4).SelectedIndex = CInt(presetCombos(12).SelectedItem)
+        rowColorButtons(4).BackColor = ColorTranslator.FromHtml(CStr(presetCombos(13).SelectedItem))
+        rowWidthTexts(4).Text = CStr(presetCombos(14).SelectedItem)
     End Sub
 
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click

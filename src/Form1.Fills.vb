@@ -674,18 +674,18 @@ Partial Public Class Form1
             Dim i As Integer
             sw.WriteLine(TextBox9.Text)
             For i = 0 To 4
-                sw.WriteLine(testCombo(i).SelectedIndex)
-                sw.WriteLine(ColorTranslator.ToHtml(testButtons(i).BackColor))
-                sw.WriteLine(testText(i).Text)
+                sw.WriteLine(rowTypeCombos(i).SelectedIndex)
+                sw.WriteLine(ColorTranslator.ToHtml(rowColorButtons(i).BackColor))
+                sw.WriteLine(rowWidthTexts(i).Text)
             Next i
             sw.Close()
             Dim sr As StreamReader = New StreamReader(Application.StartupPath & "\preset.dat", enc)
             ComboBox6.Items.Clear()
             ' After saving, the whole file is reloaded into the lists. Data line l of a preset
-            ' goes to testData(l), so group i fills testData(3i), testData(3i+1) and
-            ' testData(3i+2).
+            ' goes to presetCombos(l), so group i fills presetCombos(3i), presetCombos(3i+1) and
+            ' presetCombos(3i+2).
             For j As Integer = 0 To 14
-                Me.testData(j).Items.Clear()
+                Me.presetCombos(j).Items.Clear()
             Next
             ' At most 20 presets are loaded. Later ones stay in the file.
             For k As Integer = 0 To 19
@@ -699,7 +699,7 @@ Partial Public Class Form1
                 Me.ComboBox6.Items.Add(str)
                 For l As Integer = 0 To 14
                     str = sr.ReadLine()
-                    testData(l).Items.Add(str)
+                    presetCombos(l).Items.Add(str)
                 Next
             Next
             sr.Close()

@@ -21,35 +21,35 @@ Partial Public Class Form1
         ' read.
         fl = False
         'ComboBoxの初期設定
-        testButtons = New Button(4) {}
+        rowColorButtons = New Button(4) {}
         ' Index i links one decoration row across all these arrays (type, colour, width, layer
         ' image, overlay image, overlay check). The arrays must stay parallel.
-        testButtons(0) = Button1
-        testButtons(1) = Button2
-        testButtons(2) = Button3
-        testButtons(3) = Button4
-        testButtons(4) = Button5
+        rowColorButtons(0) = Button1
+        rowColorButtons(1) = Button2
+        rowColorButtons(2) = Button3
+        rowColorButtons(3) = Button4
+        rowColorButtons(4) = Button5
 
-        testCombo = New ComboBox(4) {}
-        testCombo(0) = ComboBox1
-        testCombo(1) = ComboBox2
-        testCombo(2) = ComboBox3
-        testCombo(3) = ComboBox4
-        testCombo(4) = ComboBox5
+        rowTypeCombos = New ComboBox(4) {}
+        rowTypeCombos(0) = ComboBox1
+        rowTypeCombos(1) = ComboBox2
+        rowTypeCombos(2) = ComboBox3
+        rowTypeCombos(3) = ComboBox4
+        rowTypeCombos(4) = ComboBox5
 
-        testText = New TextBox(4) {}
-        testText(0) = TextBox1
-        testText(1) = TextBox2
-        testText(2) = TextBox3
-        testText(3) = TextBox4
-        testText(4) = TextBox5
+        rowWidthTexts = New TextBox(4) {}
+        rowWidthTexts(0) = TextBox1
+        rowWidthTexts(1) = TextBox2
+        rowWidthTexts(2) = TextBox3
+        rowWidthTexts(3) = TextBox4
+        rowWidthTexts(4) = TextBox5
 
-        testPicture = New PictureBox(4) {}
-        testPicture(0) = PictureBox6
-        testPicture(1) = PictureBox7
-        testPicture(2) = PictureBox8
-        testPicture(3) = PictureBox9
-        testPicture(4) = PictureBox10
+        rowLayerPictures = New PictureBox(4) {}
+        rowLayerPictures(0) = PictureBox6
+        rowLayerPictures(1) = PictureBox7
+        rowLayerPictures(2) = PictureBox8
+        rowLayerPictures(3) = PictureBox9
+        rowLayerPictures(4) = PictureBox10
 
         HuchiPicture = New PictureBox(4) {}
         HuchiPicture(0) = PictureBox11
@@ -66,41 +66,41 @@ Partial Public Class Form1
         HuchiCheck(4) = CheckBox5
 
         ' Each preset stores 15 values, one per combo here, in this order.
-        testData = New ComboBox(14) {}
-        testData(0) = ComboBox7
-        testData(1) = ComboBox8
-        testData(2) = ComboBox9
-        testData(3) = ComboBox10
-        testData(4) = ComboBox11
-        testData(5) = ComboBox12
-        testData(6) = ComboBox13
-        testData(7) = ComboBox14
-        testData(8) = ComboBox15
-        testData(9) = ComboBox16
-        testData(10) = ComboBox17
-        testData(11) = ComboBox18
-        testData(12) = ComboBox19
-        testData(13) = ComboBox20
-        testData(14) = ComboBox21
+        presetCombos = New ComboBox(14) {}
+        presetCombos(0) = ComboBox7
+        presetCombos(1) = ComboBox8
+        presetCombos(2) = ComboBox9
+        presetCombos(3) = ComboBox10
+        presetCombos(4) = ComboBox11
+        presetCombos(5) = ComboBox12
+        presetCombos(6) = ComboBox13
+        presetCombos(7) = ComboBox14
+        presetCombos(8) = ComboBox15
+        presetCombos(9) = ComboBox16
+        presetCombos(10) = ComboBox17
+        presetCombos(11) = ComboBox18
+        presetCombos(12) = ComboBox19
+        presetCombos(13) = ComboBox20
+        presetCombos(14) = ComboBox21
 
         ' Index 8 is the 10% shadow. It is only a default, and lasttime.dat overrides it.
-        testCombo(0).SelectedIndex = 0
-        testCombo(1).SelectedIndex = 8
-        testCombo(2).SelectedIndex = 8
-        testCombo(3).SelectedIndex = 8
-        testCombo(4).SelectedIndex = 8
+        rowTypeCombos(0).SelectedIndex = 0
+        rowTypeCombos(1).SelectedIndex = 8
+        rowTypeCombos(2).SelectedIndex = 8
+        rowTypeCombos(3).SelectedIndex = 8
+        rowTypeCombos(4).SelectedIndex = 8
 
-        testButtons(0).BackColor = Color.Orange
-        testButtons(1).BackColor = Color.White
-        testButtons(2).BackColor = Color.Black
-        testButtons(3).BackColor = Color.Black
-        testButtons(4).BackColor = Color.Black
+        rowColorButtons(0).BackColor = Color.Orange
+        rowColorButtons(1).BackColor = Color.White
+        rowColorButtons(2).BackColor = Color.Black
+        rowColorButtons(3).BackColor = Color.Black
+        rowColorButtons(4).BackColor = Color.Black
 
         Button10.TabIndex = 0
 
         Dim tabIdx As Integer = 0
         Do
-            testText(tabIdx).TabIndex = tabIdx + 1
+            rowWidthTexts(tabIdx).TabIndex = tabIdx + 1
             tabIdx += 1
             If tabIdx > 4 Then Exit Do
         Loop
@@ -178,9 +178,9 @@ Partial Public Class Form1
             enc)
 
         For i As Integer = 0 To 4 ' 縁取り行
-            testCombo(i).SelectedIndex = resLast.ReadLine
-            testButtons(i).BackColor = System.Drawing.ColorTranslator.FromHtml(resLast.ReadLine)
-            testText(i).Text = resLast.ReadLine
+            rowTypeCombos(i).SelectedIndex = resLast.ReadLine
+            rowColorButtons(i).BackColor = System.Drawing.ColorTranslator.FromHtml(resLast.ReadLine)
+            rowWidthTexts(i).Text = resLast.ReadLine
         Next
 
         resLast.Close()
@@ -203,7 +203,7 @@ Partial Public Class Form1
 
             For i As Integer = 0 To 14 ' 縁取り行
                 tmpTag = resp.ReadLine
-                testData(i).Items.Add(tmpTag)
+                presetCombos(i).Items.Add(tmpTag)
             Next
         Next
         resp.Close()
@@ -461,16 +461,16 @@ Partial Public Class Form1
 
         'テキスト枠
         For i = 0 To 4
-            testPicture(i).Image = PictureBox1.Image
-            testPicture(i).Width = gazo_x
-            testPicture(i).Height = gazo_y
+            rowLayerPictures(i).Image = PictureBox1.Image
+            rowLayerPictures(i).Width = gazo_x
+            rowLayerPictures(i).Height = gazo_y
             ' Widths are clamped to 1..100 before use. Under Option Strict Off the text is
             ' compared numerically, and text that is not a number throws.
-            If testText(i).Text < 1 Then
-                testText(i).Text = 1
+            If rowWidthTexts(i).Text < 1 Then
+                rowWidthTexts(i).Text = 1
             End If
-            If testText(i).Text > 100 Then
-                testText(i).Text = 100
+            If rowWidthTexts(i).Text > 100 Then
+                rowWidthTexts(i).Text = 100
             End If
         Next
 
@@ -480,7 +480,7 @@ Partial Public Class Form1
         Dim tmpAlpha As Integer
         For i = 0 To 4
             '縁取りなし、または文字なしなら終了
-            If testCombo(i).SelectedIndex = 10 _
+            If rowTypeCombos(i).SelectedIndex = 10 _
                 Or RichTextBox1.Text = "" Then
                 Exit For
             End If
@@ -504,59 +504,59 @@ Partial Public Class Form1
             shiro()
             PictureBox3.Image = PictureBox4.Image
             PictureBox53.Image = PictureBox4.Image
-            If testCombo(i).SelectedIndex = 9 Then
+            If rowTypeCombos(i).SelectedIndex = 9 Then
                 Label17.Text = "装飾" & i + 1 & " 縁取り頑張り中..." + Chr(13) + Chr(13) + "ぼかしは結構時間がかかります"
                 Label17.Refresh()
-                bokashi(testButtons(i).BackColor)
+                bokashi(rowColorButtons(i).BackColor)
                 Label17.Text = "装飾" & i + 1 & " 縁取り頑張り中..."
                 Label17.Refresh()
-            ElseIf testCombo(i).SelectedIndex < 5 Then
+            ElseIf rowTypeCombos(i).SelectedIndex < 5 Then
                 '縁取り
-                huchidori(testText(i).Text)
+                huchidori(rowWidthTexts(i).Text)
             Else
                 '影
-                kage(testText(i).Text, CheckBox11.Checked)
+                kage(rowWidthTexts(i).Text, CheckBox11.Checked)
             End If
             PictureBox4.Image = PictureBox3.Image
-            If testCombo(i).SelectedIndex <> 9 Then
+            If rowTypeCombos(i).SelectedIndex <> 9 Then
 
 
                 ' Index 0-4 are outlines and 5-8 are shadows, with the opacity steps 100%, 50%,
                 ' 30%, 10% and 2% of 255. Int truncates, so 127.5 gives 127, 76.5 gives 76, 25.5
                 ' gives 25 and 5.1 gives 5. Index 9 is blur and skips this block.
-                If testCombo(i).SelectedIndex = 0 Then
+                If rowTypeCombos(i).SelectedIndex = 0 Then
                     tmpAlpha = 255
                 End If
 
-                If testCombo(i).SelectedIndex = 1 Then
+                If rowTypeCombos(i).SelectedIndex = 1 Then
                     tmpAlpha = Int(127.5)
                 End If
-                If testCombo(i).SelectedIndex = 2 Then
+                If rowTypeCombos(i).SelectedIndex = 2 Then
                     tmpAlpha = Int(76.5)
                 End If
-                If testCombo(i).SelectedIndex = 3 Then
+                If rowTypeCombos(i).SelectedIndex = 3 Then
                     tmpAlpha = Int(25.5)
                 End If
-                If testCombo(i).SelectedIndex = 4 Then
+                If rowTypeCombos(i).SelectedIndex = 4 Then
                     tmpAlpha = Int(5.1)
                 End If
-                If testCombo(i).SelectedIndex = 5 Then
+                If rowTypeCombos(i).SelectedIndex = 5 Then
                     tmpAlpha = 255
                 End If
 
-                If testCombo(i).SelectedIndex = 6 Then
+                If rowTypeCombos(i).SelectedIndex = 6 Then
                     tmpAlpha = Int(127.5)
                 End If
-                If testCombo(i).SelectedIndex = 7 Then
+                If rowTypeCombos(i).SelectedIndex = 7 Then
                     tmpAlpha = Int(76.5)
                 End If
-                If testCombo(i).SelectedIndex = 8 Then
+                If rowTypeCombos(i).SelectedIndex = 8 Then
                     tmpAlpha = Int(25.5)
                 End If
 
                 If HuchiCheck(i).Checked = False Then
                     '色抜き
-                    gcopy(tmpAlpha, testButtons(i).BackColor.R, testButtons(i).BackColor.G, testButtons(i).BackColor.B)
+                    gcopy(tmpAlpha, rowColorButtons(i).BackColor.R, rowColorButtons(i).BackColor.G, rowColorButtons(i).BackColor.B)
                 Else
                     '色重ね
                     PictureBox16.Image = HuchiPicture(i).Image
@@ -567,8 +567,8 @@ Partial Public Class Form1
                 End If
             End If
 
-            ' Each row's finished image is kept in testPicture(i) so that it can be stacked after
-            ' the loop.
+            ' Each row's finished image is kept in rowLayerPictures(i) so that it can be stacked
+            ' after the loop.
             PicBack(i)
             Application.DoEvents()
 
@@ -675,16 +675,16 @@ Partial Public Class Form1
         Dim img2 As Image = PictureBox4.Image
         g2.DrawImage(img2, _
             0, 0, img2.Width, img2.Height)
-        testPicture(picNo).Image = cBmp2
+        rowLayerPictures(picNo).Image = cBmp2
         g2.Dispose()
     End Sub
 
     Private Sub Zenkasane(ByVal lpNo As Integer)
-        Dim cBmp2 As New Bitmap(testPicture(lpNo).Width, testPicture(lpNo).Height)
+        Dim cBmp2 As New Bitmap(rowLayerPictures(lpNo).Width, rowLayerPictures(lpNo).Height)
         Dim g2 As Graphics = Graphics.FromImage(cBmp2)
 
         Dim img2 As Image = PictureBox4.Image
-        Dim img3 As Image = testPicture(lpNo).Image
+        Dim img3 As Image = rowLayerPictures(lpNo).Image
         g2.DrawImage(img2, _
             0, 0, img2.Width, img2.Height)
         g2.DrawImage(img3, _

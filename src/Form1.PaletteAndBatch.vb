@@ -175,7 +175,7 @@ Partial Public Class Form1
     ''' Handles MouseUp only: the left button applies the colour, the right one opens the picker.
     ''' (Mono raises a mouse Click with plain EventArgs, which this signature cannot take.)
     ''' </summary>
-    Private Sub Button36_Click(sender As Object, e As MouseEventArgs) Handles Button36.MouseUp
+    Private Sub Button36_MouseUp(sender As Object, e As MouseEventArgs) Handles Button36.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button36.BackColor
         Else
@@ -217,9 +217,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same as Button36_Click, for Button37.
+    ''' Same as Button36_MouseUp, for Button37.
     ''' </summary>
-    Private Sub Button37_Click(sender As Object, e As MouseEventArgs) Handles Button37.MouseUp
+    Private Sub Button37_MouseUp(sender As Object, e As MouseEventArgs) Handles Button37.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button37.BackColor
         Else
@@ -255,9 +255,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same as Button36_Click, for Button38.
+    ''' Same as Button36_MouseUp, for Button38.
     ''' </summary>
-    Private Sub Button38_Click(sender As Object, e As MouseEventArgs) Handles Button38.MouseUp
+    Private Sub Button38_MouseUp(sender As Object, e As MouseEventArgs) Handles Button38.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button38.BackColor
         Else
@@ -293,9 +293,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same as Button36_Click, for Button39.
+    ''' Same as Button36_MouseUp, for Button39.
     ''' </summary>
-    Private Sub Button39_Click(sender As Object, e As MouseEventArgs) Handles Button39.MouseUp
+    Private Sub Button39_MouseUp(sender As Object, e As MouseEventArgs) Handles Button39.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button39.BackColor
         Else
@@ -331,9 +331,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same as Button36_Click, for Button40.
+    ''' Same as Button36_MouseUp, for Button40.
     ''' </summary>
-    Private Sub Button40_Click(sender As Object, e As MouseEventArgs) Handles Button40.MouseUp
+    Private Sub Button40_MouseUp(sender As Object, e As MouseEventArgs) Handles Button40.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button40.BackColor
         Else
@@ -369,9 +369,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same as Button36_Click, for Button41.
+    ''' Same as Button36_MouseUp, for Button41.
     ''' </summary>
-    Private Sub Button41_Click(sender As Object, e As MouseEventArgs) Handles Button41.MouseUp
+    Private Sub Button41_MouseUp(sender As Object, e As MouseEventArgs) Handles Button41.MouseUp
         If e.Button = MouseButtons.Left Then
             RichTextBox1.SelectionColor = Button41.BackColor
         Else

@@ -112,9 +112,9 @@ Partial Public Class Form1
         Dim col1 As Color
         Dim col2 As Color
 
-        Dim youkokax1, youkokay1, youkokax2, youkokay2 As Integer
+        Dim SurroundLeft, SurroundTop, SurroundRight, SurroundBottom As Integer
 
-        Dim f2 As Boolean = False
+        Dim SurroundFlag As Boolean = False
 
         bmpP1.BeginAccess() : bmpP3.BeginAccess() : bmpP2.BeginAccess()
 
@@ -126,11 +126,11 @@ Partial Public Class Form1
                 col1 = bmpP1.GetPixel(i, j) : bmpP3.SetPixel(i, j, col1)
 
                 If col1.A <> 0 And col1.R = PictureBox17.BackColor.R And col1.G = PictureBox17.BackColor.G And col1.B = PictureBox17.BackColor.B Then
-                    If Not f2 Then : f2 = True : youkokax1 = i : youkokay1 = j : youkokax2 = i : youkokay2 = j : End If
-                    If youkokax1 > i Then youkokax1 = i
-                    If youkokay1 > j Then youkokay1 = j
-                    If youkokax2 < i Then youkokax2 = i
-                    If youkokay2 < j Then youkokay2 = j
+                    If Not SurroundFlag Then : SurroundFlag = True : SurroundLeft = i : SurroundTop = j : SurroundRight = i : SurroundBottom = j : End If
+                    If SurroundLeft > i Then SurroundLeft = i
+                    If SurroundTop > j Then SurroundTop = j
+                    If SurroundRight < i Then SurroundRight = i
+                    If SurroundBottom < j Then SurroundBottom = j
                 End If
             Next i
         Next j
@@ -139,14 +139,14 @@ Partial Public Class Form1
 
         ' Only pixels inside that box with the target colour are replaced. Everything else keeps
         ' the copy from the first pass.
-        For j = youkokay1 To youkokay2
-            For i = youkokax1 To youkokax2
+        For j = SurroundTop To SurroundBottom
+            For i = SurroundLeft To SurroundRight
                 col1 = bmpP1.GetPixel(i, j)
                 If col1.A <> 0 And col1.R = PictureBox17.BackColor.R And col1.G = PictureBox17.BackColor.G And col1.B = PictureBox17.BackColor.B Then
                     ' Stretch mode scales the texture over the box. For a texture 200 wide and a
                     ' box 100 wide, offset 50 reads texture x 100.
-                    xx = CInt(Int(PictureBox20.Width / Math.Max(1, youkokax2 - youkokax1) * (i - youkokax1)))
-                    yy = CInt(Int(PictureBox20.Height / Math.Max(1, youkokay2 - youkokay1) * (j - youkokay1)))
+                    xx = CInt(Int(PictureBox20.Width / Math.Max(1, SurroundRight - SurroundLeft) * (i - SurroundLeft)))
+                    yy = CInt(Int(PictureBox20.Height / Math.Max(1, SurroundBottom - SurroundTop) * (j - SurroundTop)))
                     If xx > PictureBox20.Width - 1 Then xx = PictureBox20.Width - 1
                     If yy > PictureBox20.Height - 1 Then yy = PictureBox20.Height - 1
                     If xx < 0 Then xx = 1
@@ -156,10 +156,10 @@ Partial Public Class Form1
                     Else
                         ' Tile mode uses the offset from the box corner and wraps it by the
                         ' texture size.
-                        Dim xx2 = i - youkokax1
-                        Dim yy2 = j - youkokay1
-                        If i - youkokax1 >= PictureBox20.Width - 1 Then xx2 = (i - youkokax1) Mod PictureBox20.Width
-                        If j - youkokay1 >= PictureBox20.Height - 1 Then yy2 = (j - youkokay1) Mod PictureBox20.Height
+                        Dim xx2 = i - SurroundLeft
+                        Dim yy2 = j - SurroundTop
+                        If i - SurroundLeft >= PictureBox20.Width - 1 Then xx2 = (i - SurroundLeft) Mod PictureBox20.Width
+                        If j - SurroundTop >= PictureBox20.Height - 1 Then yy2 = (j - SurroundTop) Mod PictureBox20.Height
                         col2 = bmpP2.GetPixel(xx2, yy2)
                     End If
                     bmpP3.SetPixel(i, j, col2)
@@ -401,7 +401,7 @@ Partial Public Class Form1
         Dim col2 As Color
         Dim col3 As Color
         Dim saishoY, saigoY, saishoX, saigoX As Integer
-        Dim y_pointer, NandemoL As Integer
+        Dim y_pointer, lineTop As Integer
 
         '4ページ目RichtextBox3をRichTextBox2に行ごとにコピーし、レイヤーごとに合成
         For k = 0 To RichTextBox3.Lines.Length - 1
@@ -507,18 +507,18 @@ Partial Public Class Form1
                                 End If
                             End If
                             ' Each line is moved up by its own first ink row (saishoY), then
-                            ' placed below the earlier lines (NandemoL) plus TextBox16 times the
+                            ' placed below the earlier lines (lineTop) plus TextBox16 times the
                             ' line index. Rows that would land at PictureBox1.Height - 1 or below
                             ' are dropped.
-                            If j - saishoY + NandemoL + (CDbl(TextBox16.Text) * k) < PictureBox1.Height - 1 Then
-                                bmp5P.SetPixel(i, CInt(j - saishoY + NandemoL + (CDbl(TextBox16.Text) * k)), col3)
+                            If j - saishoY + lineTop + (CDbl(TextBox16.Text) * k) < PictureBox1.Height - 1 Then
+                                bmp5P.SetPixel(i, CInt(j - saishoY + lineTop + (CDbl(TextBox16.Text) * k)), col3)
                             End If
                         End If
                     Next i
                 Next j
                 ' The line height added here is from its first to its last mask row. Line spacing
                 ' comes only from TextBox16 above.
-                NandemoL = NandemoL + (saigoY - saishoY)
+                lineTop = lineTop + (saigoY - saishoY)
 
                 bmp3P.EndAccess()
                 bmp2P.EndAccess()
@@ -527,7 +527,7 @@ Partial Public Class Form1
             Else
                 ' An empty line has no pixels to measure, so it advances by the TextBox6 font size
                 ' times 2, matching ZoomFactor 2.
-                NandemoL = CInt(NandemoL + (CDbl(TextBox6.Text) * 2))
+                lineTop = CInt(lineTop + (CDbl(TextBox6.Text) * 2))
             End If
 
             ' Lets the progress label repaint between lines of a long text.
@@ -563,32 +563,32 @@ Partial Public Class Form1
         saigoXhozon = saigoX
         saigoYhozon = saigoY
 
-        Dim nandeyen = CInt(Val(TextBox1.Text) + Val(TextBox2.Text) + Val(TextBox3.Text) + Val(TextBox4.Text) + Val(TextBox5.Text) + 1)
-        Dim tesuto = CInt(TextBox7.Text)
+        Dim decorationMargin = CInt(Val(TextBox1.Text) + Val(TextBox2.Text) + Val(TextBox3.Text) + Val(TextBox4.Text) + Val(TextBox5.Text) + 1)
+        Dim drawY = CInt(TextBox7.Text)
 
         ' Negative offsets are stored back as 0, so the saved value is never negative.
-        If tesuto < 0 Then tesuto = 0
-        TextBox7.Text = CStr(tesuto) : TextBox7.Refresh()
+        If drawY < 0 Then drawY = 0
+        TextBox7.Text = CStr(drawY) : TextBox7.Refresh()
 
         ' Vertical placement in a 1080-high frame. For 0 (top), the text starts at TextBox7 plus
         ' the TextBox1–TextBox5 sum plus 1. For 1 (centre), a 200-pixel block starts at 440 plus
         ' TextBox7. For 2 (bottom), it is measured up from 1070.
         Select Case ComboBox25.SelectedIndex
             Case 0
-                tesuto = tesuto + nandeyen - saishoY
+                drawY = drawY + decorationMargin - saishoY
             Case 1
-                tesuto = CInt((1080 - (saigoY - saishoY)) / 2 + tesuto)
+                drawY = CInt((1080 - (saigoY - saishoY)) / 2 + drawY)
             Case 2
-                tesuto = 1070 - (saigoY - saishoY) - tesuto - nandeyen - saishoY
+                drawY = 1070 - (saigoY - saishoY) - drawY - decorationMargin - saishoY
         End Select
 
-        Dim tezaki As Integer = CInt(TextBox15.Text)
+        Dim drawX As Integer = CInt(TextBox15.Text)
 
         Dim bmp9 As New Bitmap(PictureBox1.Width, PictureBox1.Height)
         Dim g9 As Graphics = Graphics.FromImage(bmp9)
         Dim imgx As Image = PictureBox1.Image
 
-        g9.DrawImage(imgx, tezaki, tesuto, imgx.Width, imgx.Height)
+        g9.DrawImage(imgx, drawX, drawY, imgx.Width, imgx.Height)
 
         PictureBox1.Image = bmp9
         PictureBox2.Image = bmp9
@@ -597,7 +597,7 @@ Partial Public Class Form1
 
         PictureBox5.Image = bmp9
         For i4 As Integer = 0 To 4
-            testPicture(i4).Image = bmp9
+            rowLayerPictures(i4).Image = bmp9
         Next
 
         g.Dispose()
@@ -708,9 +708,9 @@ Partial Public Class Form1
         '内容を１行書き込む
         ' There are 3 lines per entry for 5 entries: combo index, HTML colour, then text.
         For i As Integer = 0 To 4
-            sw.WriteLine(testCombo(i).SelectedIndex)
-            sw.WriteLine(ColorTranslator.ToHtml(testButtons(i).BackColor))
-            sw.WriteLine(testText(i).Text)
+            sw.WriteLine(rowTypeCombos(i).SelectedIndex)
+            sw.WriteLine(ColorTranslator.ToHtml(rowColorButtons(i).BackColor))
+            sw.WriteLine(rowWidthTexts(i).Text)
         Next
         '閉じる
         sw.Close()

@@ -25,11 +25,11 @@ Partial Public Class Form1
     ''' NullReferenceException. An index past the end throws IndexOutOfRangeException, so loops over
     ''' them should take their bounds from the array itself.
     ''' </summary>
-    Dim testButtons As Button()
-    Dim testCombo As ComboBox()
-    Dim testText As TextBox()
-    Dim testPicture As PictureBox()
-    Dim testData As ComboBox()
+    Dim rowColorButtons As Button()
+    Dim rowTypeCombos As ComboBox()
+    Dim rowWidthTexts As TextBox()
+    Dim rowLayerPictures As PictureBox()
+    Dim presetCombos As ComboBox()
     Dim HuchiPicture As PictureBox()
     Dim HuchiCheck As CheckBox()
     Dim cuscol As Integer
