@@ -195,11 +195,11 @@ Public Class Form3
                         End If
                         Label1.Text = (eY - fY) & " (" & cnt & ")"
                     Case 1
-                        cnt = cnt + Int(1920 / Val(TextBox1.Text))
-                        If cnt >= 1920 Then
-                            cnt = 1920
+                        cnt = cnt + Int(videoWidth / Val(TextBox1.Text))
+                        If cnt >= videoWidth Then
+                            cnt = videoWidth
                         End If
-                        Label1.Text = 1920 & " (" & cnt & ")"
+                        Label1.Text = videoWidth & " (" & cnt & ")"
                 End Select
 
                 viewview()
