@@ -3,8 +3,6 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Windows フォーム デザイナーで必要です。
-
     Private Sub Button44_Click(sender As Object, e As EventArgs) Handles Button44.Click
         Dim num, hh As Integer
         If RichTextBox1.Text <> "" Then
